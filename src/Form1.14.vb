@@ -1,0 +1,49 @@
+Partial Public Class Form1
+    Inherits Form
+
+    ''' <summary>
+    ''' WithEvents lets handlers in this class attach through Handles clauses on these fields.
+    ''' Assigning another control to a field detaches those handlers from the old control and
+    ''' attaches them to the new one.
+    ''' </summary>
+    Friend WithEvents Label3 As Label
+    ''' <summary>
+    ''' Button5 and Button1 are PictureBox controls despite their names, so handlers and code using
+    ''' them get PictureBox members and events, not Button ones.
+    ''' </summary>
+    Friend WithEvents Button5 As PictureBox
+    Friend WithEvents Button1 As PictureBox
+    Friend WithEvents Label94 As Label
+    Friend WithEvents Label93 As Label
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents LockOff As Button
+    Friend WithEvents Lockon As Button
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents Button12 As Button
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Button18 As Button
+    Friend WithEvents Button17 As Button
+    Friend WithEvents Button16 As Button
+    Friend WithEvents Button15 As Button
+    Friend WithEvents Button14 As Button
+    Friend WithEvents Button13 As Button
+    Friend WithEvents Panel2 As Panel
+    ''' <summary>
+    ''' Two separate WebBrowser controls are declared, so each keeps its own page and navigation
+    ''' history.
+    ''' </summary>
+    Friend WithEvents WebBrowser1 As WebBrowser
+    Friend WithEvents WebBrowser2 As WebBrowser
+    Friend WithEvents RadioButton3 As RadioButton
+    Friend WithEvents RadioButton2 As RadioButton
+    Friend WithEvents Button4 As Button
+    Friend WithEvents Label15 As Label
+    Friend WithEvents NoPhoto As PictureBox
+    Friend WithEvents Book_Button As Button
+    Friend WithEvents Label16 As Label
+    Friend WithEvents ToolTip2 As ToolTip
+End Class

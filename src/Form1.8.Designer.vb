@@ -1,0 +1,51 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Chart01 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTip3 As System.Windows.Forms.ToolTip
+    Friend WithEvents Chart02 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart03 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart04 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart05 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart06 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart07 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart08 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart09 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart10 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart11 As System.Windows.Forms.PictureBox
+    Friend WithEvents Chart12 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button06 As System.Windows.Forms.Button
+    Friend WithEvents UPC01 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC02 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC03 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC04 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC05 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC06 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC07 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC08 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC09 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC10 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC11 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC12 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC201 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC202 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC203 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC204 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC205 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC206 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC207 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC208 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC209 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC210 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC211 As System.Windows.Forms.PictureBox
+    Friend WithEvents UPC212 As System.Windows.Forms.PictureBox
+    Friend WithEvents EBAY01 As System.Windows.Forms.PictureBox
+    Friend WithEvents EBAY02 As System.Windows.Forms.PictureBox
+    Friend WithEvents EBAY03 As System.Windows.Forms.PictureBox
+    Friend WithEvents EBAY04 As System.Windows.Forms.PictureBox
+    Friend WithEvents EBAY05 As System.Windows.Forms.PictureBox
+    Friend WithEvents EBAY06 As System.Windows.Forms.PictureBox
+    Friend WithEvents EBAY07 As System.Windows.Forms.PictureBox
+    Friend WithEvents EBAY08 As System.Windows.Forms.PictureBox
+    Friend WithEvents EBAY09 As System.Windows.Forms.PictureBox
+End Class
