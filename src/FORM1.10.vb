@@ -335,7 +335,7 @@ Partial Public Class Form1
                 My.Computer.Network.UploadFile(Path & "Contribute.html", New Uri("ftp://WelviLio.net/Contribute.html"), "<FTP_USER>", "<FTP_PASSWORD>", True, 120)
                 LineIn = "http://www.WelviLio.net/database/contribute/Contribute/Contribute.html"
                 ' With Cfg(12) = "1" the page opens in the default browser. Otherwise the URL is
-                ' written to Pass.txt and Form5 is shown.
+                ' written to Pass.txt and Form3 shows it.
                 If Cfg(12) = "1" Then
                     Call Process.Start(LineIn)
                 Else
@@ -343,7 +343,7 @@ Partial Public Class Form1
                     PrintLine(1, LineIn)
                     FileClose(1)
                     Me.Visible = False
-                    Form5.Visible = True
+                    Form3.Visible = True
                 End If
                 Exit Sub
             End If

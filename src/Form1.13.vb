@@ -171,6 +171,52 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Loads the category names into CatNames from index 1, keeping the "ZZ Version" end marker,
+    ''' and puts their count into GenAll(1).
+    ''' </summary>
+    Private Sub Thread001()
+        Dim tempint00 As Int32
+        tempint00 = 0
+        CatNames(tempint00) = Nothing
+        Dim StringReader1 = New StringReader(File.ReadAllText(Path & "Master_Cat.idx"))
+        Do
+            tempint00 = tempint00 + 1
+            CatNames(tempint00) = StringReader1.ReadLine()
+        Loop Until CatNames(tempint00) = Nothing
+        GenAll(1) = Trim(Str(tempint00 - 1))
+        ThreadCount = ThreadCount + 1
+    End Sub
+
+    ''' <summary>
+    ''' Loads the manufacturer names into MfgNames from index 1 and puts their count into GenAll(2).
+    ''' </summary>
+    Private Sub Thread002()
+        Dim tempint00 As Int32
+        tempint00 = 0
+        MfgNames(tempint00) = Nothing
+        Dim StringReader1 = New StringReader(File.ReadAllText(Path & "Master_Mfg.idx"))
+        Do
+            tempint00 = tempint00 + 1
+            MfgNames(tempint00) = StringReader1.ReadLine()
+        Loop Until MfgNames(tempint00) = Nothing
+        GenAll(2) = Trim(Str(tempint00 - 1))
+        ThreadCount = ThreadCount + 1
+    End Sub
+
+    ''' <summary>
+    ''' Splits the newest catalog record, the one with the latest add date in field 21, into PC.
+    ''' </summary>
+    Private Sub DevID()
+        Dim tempint00 As Int64
+        Dim Newest() As String = Items(1).Split("|"c)
+        For tempint00 = 2 To MaxItems
+            PC = Items(tempint00).Split("|"c)
+            If PC.Length > 21 AndAlso Val(PC(21)) > Val(Newest(21)) Then Newest = PC
+        Next
+        PC = Newest
+    End Sub
+
+    ''' <summary>
     ''' Loads the review index into RVL from index 1. It stops at end of text or at the first empty
     ''' line, and the last slot written holds that Nothing.
     ''' </summary>

@@ -1036,8 +1036,8 @@ Partial Public Class Form1
 
         If About.NewUp.Text <> Nothing And Cfg(11) = "1" Then
             TopMost = False
-            Form8.Show()
-            Form8.TopMost = True
+            About.Show()
+            About.TopMost = True
         End If
         If Trim(WorkBox.Text) = Nothing Then WorkBox.Text = "Catalog"
         Me.Refresh()

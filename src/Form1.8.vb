@@ -8,7 +8,7 @@ Partial Public Class Form1
     Inherits Form
 
     ''' <summary>
-    ''' Lays out the window and all twelve tiles for the size named in Cfg(5), then shows Form10
+    ''' Lays out the window and all twelve tiles for the size named in Cfg(5), then shows Registration
     ''' when NeedReg is 100. Rescale acts as a one-shot trigger. This handler clears Rescale itself,
     ''' which raises CheckedChanged again. That nested call skips the layout and only runs the
     ''' registration check.
@@ -1041,10 +1041,10 @@ Partial Public Class Form1
         End If
         ' This runs on every call, layout or not. Because of the nested call from clearing
         ' Rescale, a rescale with NeedReg = 100 reaches this block twice: once inside the nested
-        ' call and once after it returns. The main form is minimized so Form10 is left in front.
+        ' call and once after it returns. The main form is minimized so Registration is left in front.
         If NeedReg = 100 Then
-            Form10.Visible = True
-            Form10.BringToFront()
+            Registration.Visible = True
+            Registration.BringToFront()
             Me.WindowState = FormWindowState.Minimized
         End If
 

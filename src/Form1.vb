@@ -48,6 +48,9 @@ Partial Public Class Form1
 
     Public ThreadCount As Integer = 0
 
+    Public LogData, IPa, Datapath, Todday, ToddayLong, TodayCalc, RID, RegName, RegID, eaddress, CurrName, CountDown, Rate As String
+    Public PhotoStatus, EU, RegStatus, FormBack, FormFlip, PassVar02, NeedReg As Integer
+
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -56,3 +59,12 @@ Partial Public Class Form1
     End Sub
 
 End Class
+
+''' <summary>
+''' Price conversion shared by Form1 and Reports: the converted price texts, the InStr position of
+''' their decimal point, and the exchange rate text.
+''' </summary>
+Public Module Conversion
+    Public LMCcvt, LWPcvt, MIPcvt, MISPcvt, CVal As String
+    Public CVTx As Integer
+End Module

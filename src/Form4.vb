@@ -116,7 +116,7 @@ Public Class Form4
         Loop Until a = 27
         current = 1
         ' Current.idx gives the photo index and image to resume. Its presence also makes closing
-        ' return to Form7.
+        ' return to Book.
         If My.Computer.FileSystem.FileExists(Form1.Path & "Current.idx") Then
             FileOpen(1, Form1.Path & "Current.idx", OpenMode.Input)
             current = Val(LineInput(1))
@@ -214,8 +214,8 @@ Public Class Form4
     ''' </summary>
     Public Sub buhbye() Handles Me.FormClosing
         If My.Computer.FileSystem.FileExists(Form1.Path + "Current.idx") Then
-            Form7.Visible = True
-            Form7.BringToFront()
+            Book.Visible = True
+            Book.BringToFront()
         Else
             Form1.Visible = True
             Form1.BringToFront()

@@ -6,6 +6,10 @@ Partial Public Class Reports
     Friend WithEvents Report_Style As System.Windows.Forms.ComboBox
     Friend WithEvents Label42 As System.Windows.Forms.Label
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     ''' <summary>
     ''' Prepares the report screen: resolves paths and currency, loads the preview page, fills the
     ''' collection list from Collection.dat, then selects the Custom style.
