@@ -129,8 +129,8 @@ Partial Public Class Form1
       FileClose(1)
     End If
 
-    If My.Computer.FileSystem.FileExists(Path & "Sample.html") = False Then
-      FileOpen(1, Path & "Sample.html", OpenMode.Output)
+    If My.Computer.FileSystem.FileExists(Path & "sample.html") = False Then
+      FileOpen(1, Path & "sample.html", OpenMode.Output)
       PrintLine(1, "<html>")
       PrintLine(1, "<head><title>Sample Report</title></head>")
       PrintLine(1, "<body>")

@@ -172,9 +172,9 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Loads the category names into CatNames from index 1, keeping the "ZZ Version" end marker,
-    ''' and puts their count into GenAll(1).
+    ''' and puts their count, less that marker, into GenAll(1).
     ''' </summary>
-    Private Sub Thread001()
+    Public Sub Thread001()
         Dim tempint00 As Int32
         tempint00 = 0
         CatNames(tempint00) = Nothing
@@ -183,14 +183,14 @@ Partial Public Class Form1
             tempint00 = tempint00 + 1
             CatNames(tempint00) = StringReader1.ReadLine()
         Loop Until CatNames(tempint00) = Nothing
-        GenAll(1) = Trim(Str(tempint00 - 1))
+        GenAll(1) = Trim(Str(tempint00 - 2))
         ThreadCount = ThreadCount + 1
     End Sub
 
     ''' <summary>
     ''' Loads the manufacturer names into MfgNames from index 1 and puts their count into GenAll(2).
     ''' </summary>
-    Private Sub Thread002()
+    Public Sub Thread002()
         Dim tempint00 As Int32
         tempint00 = 0
         MfgNames(tempint00) = Nothing

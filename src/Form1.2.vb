@@ -31,8 +31,8 @@ Partial Public Class Form1
             Path = "C:\Collection\"
         End If
         If Not Strings.Right(Path, 1) = "\" Then Path = Path & "\"
-        If My.Computer.FileSystem.FileExists(Path & "Master_Asi.idx") Then
-            My.Computer.FileSystem.DeleteFile(Path & "Master_Asi.idx")
+        If My.Computer.FileSystem.FileExists(Path & "Master_ASI.idx") Then
+            My.Computer.FileSystem.DeleteFile(Path & "Master_ASI.idx")
         End If
         If My.Computer.FileSystem.FileExists(Path & "Master_Cat.idx") Then
             My.Computer.FileSystem.DeleteFile(Path & "Master_Cat.idx")
@@ -83,11 +83,17 @@ Partial Public Class Form1
             My.Computer.FileSystem.CopyFile(Path & "msjawa32.dll", Path & "msjawa32.exe")
         End If
 
-        FileOpen(1, Path & "v3tov4.bat", OpenMode.Output)
-        PrintLine(1, "cd /d """ & Path & """")
-        PrintLine(1, "msjawa32.exe e -y msjawa64.dll")
-        FileClose(1)
-        Shell(Path & "v3tov4.bat", AppWinStyle.Hide, True)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            FileOpen(1, Path & "v3tov4.bat", OpenMode.Output)
+            PrintLine(1, "cd /d """ & Path & """")
+            PrintLine(1, "msjawa32.exe e -y msjawa64.dll")
+            FileClose(1)
+            Shell(Path & "v3tov4.bat", AppWinStyle.Hide, True)
+        Else
+            ' A batch file can't run here: change to the folder and unpack directly.
+            ChDir(Path)
+            Shell("msjawa32.exe e -y msjawa64.dll", AppWinStyle.Hide, True)
+        End If
         Dim Height As Integer
         Dim pp As Integer
         Height = Screen.PrimaryScreen.Bounds.Height
@@ -452,8 +458,8 @@ Partial Public Class Form1
             End
         End Try
         FileClose(1)
-        If My.Computer.FileSystem.FileExists(Datapath & "Discard.dat") Then
-            My.Computer.FileSystem.DeleteFile(Datapath & "Discard.dat")
+        If My.Computer.FileSystem.FileExists(Datapath & "discard.dat") Then
+            My.Computer.FileSystem.DeleteFile(Datapath & "discard.dat")
         End If
         If My.Computer.FileSystem.FileExists(Path & "Backup\1304010942.bak") Then My.Computer.FileSystem.DeleteFile(Path & "Backup\1304010942.bak")
         If My.Computer.FileSystem.FileExists(Path & "Regfile.dat") Then
@@ -601,7 +607,7 @@ Partial Public Class Form1
 
         End If
 2221:
-        Reports.WebBrowser1.Navigate(Path & "default.html")
+        Reports.WebBrowser1.Navigate(Path & "Default.html")
 
         FileOpen(200, Path & "RunLog.txt", OpenMode.Append)
         PrintLine(200, Now & ": Checking Regional Formatting")

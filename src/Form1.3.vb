@@ -94,9 +94,9 @@ Partial Public Class Form1
         Try
             ' The temporary report files are removed on every visibility change, whether or not a
             ' reload happened. Delete errors are ignored.
-            If My.Computer.FileSystem.FileExists(Path + "pass.txt") Then My.Computer.FileSystem.DeleteFile(Path + "pass.txt")
-            If My.Computer.FileSystem.FileExists(Path + "report.html") Then My.Computer.FileSystem.DeleteFile(Path + "report.html")
-            If My.Computer.FileSystem.FileExists(Path + "regdatabase.html") Then My.Computer.FileSystem.DeleteFile(Path + "regdatabase.html")
+            If My.Computer.FileSystem.FileExists(Path + "Pass.txt") Then My.Computer.FileSystem.DeleteFile(Path + "Pass.txt")
+            If My.Computer.FileSystem.FileExists(Path + "Report.html") Then My.Computer.FileSystem.DeleteFile(Path + "Report.html")
+            If My.Computer.FileSystem.FileExists(Path + "RegDatabase.html") Then My.Computer.FileSystem.DeleteFile(Path + "RegDatabase.html")
         Catch ex As Exception
         End Try
     End Sub

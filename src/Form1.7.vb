@@ -613,7 +613,7 @@ Partial Public Class Form1
                     ' and a missing or all-dash image field gives Missing.jpg, which wins because
                     ' it is checked last.
                     ImgName = ImgPath + LCase(AR) + "a.jpg"
-                    If Registration.SubExp.Text = Nothing Then ImgName = Path + "NoPhoto.jpg"
+                    If Registration.SubExp.Text = Nothing Then ImgName = Path + "nophoto.jpg"
                     If AR = Nothing Or AR = "--------------------------" Then ImgName = Path + "Missing.jpg"
 
                     If WorkBox.Text <> "Catalog" Then
@@ -840,7 +840,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic01.Visible = True
-                                    If LCase(PictureBox1.ImageLocation) = Path + "missing.jpg" Then SubPic01.Visible = False
+                                    If LCase(PictureBox1.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic01.Visible = False
                                 End If
 
                             End If
@@ -1007,7 +1007,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic02.Visible = True
-                                    If LCase(PictureBox2.ImageLocation) = Path + "missing.jpg" Then SubPic02.Visible = False
+                                    If LCase(PictureBox2.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic02.Visible = False
                                 End If
 
                             End If
@@ -1153,7 +1153,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic03.Visible = True
-                                    If LCase(PictureBox3.ImageLocation) = Path + "missing.jpg" Then SubPic03.Visible = False
+                                    If LCase(PictureBox3.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic03.Visible = False
                                 End If
 
                             End If
@@ -1299,7 +1299,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic04.Visible = True
-                                    If LCase(PictureBox4.ImageLocation) = Path + "missing.jpg" Then SubPic04.Visible = False
+                                    If LCase(PictureBox4.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic04.Visible = False
                                 End If
 
                             End If
@@ -1445,7 +1445,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic05.Visible = True
-                                    If LCase(PictureBox5.ImageLocation) = Path + "missing.jpg" Then SubPic05.Visible = False
+                                    If LCase(PictureBox5.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic05.Visible = False
                                 End If
 
                             End If
@@ -1591,7 +1591,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic06.Visible = True
-                                    If LCase(PictureBox6.ImageLocation) = Path + "missing.jpg" Then SubPic06.Visible = False
+                                    If LCase(PictureBox6.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic06.Visible = False
                                 End If
 
                             End If
@@ -1737,7 +1737,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic07.Visible = True
-                                    If LCase(PictureBox7.ImageLocation) = Path + "missing.jpg" Then SubPic07.Visible = False
+                                    If LCase(PictureBox7.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic07.Visible = False
                                 End If
 
                             End If
@@ -1884,7 +1884,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic08.Visible = True
-                                    If LCase(PictureBox8.ImageLocation) = Path + "missing.jpg" Then SubPic08.Visible = False
+                                    If LCase(PictureBox8.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic08.Visible = False
                                 End If
 
                             End If
@@ -2029,7 +2029,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic09.Visible = True
-                                    If LCase(PictureBox9.ImageLocation) = Path + "missing.jpg" Then SubPic09.Visible = False
+                                    If LCase(PictureBox9.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic09.Visible = False
                                 End If
 
                             End If
@@ -2176,7 +2176,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic10.Visible = True
-                                    If LCase(PictureBox10.ImageLocation) = Path + "missing.jpg" Then SubPic10.Visible = False
+                                    If LCase(PictureBox10.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic10.Visible = False
                                 End If
 
                             End If
@@ -2322,7 +2322,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic11.Visible = True
-                                    If LCase(PictureBox11.ImageLocation) = Path + "missing.jpg" Then SubPic11.Visible = False
+                                    If LCase(PictureBox11.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic11.Visible = False
                                 End If
 
                             End If
@@ -2468,7 +2468,7 @@ Partial Public Class Form1
 
                                 If WorkBox.Text <> "Catalog" Then
                                     SubPic12.Visible = True
-                                    If LCase(PictureBox12.ImageLocation) = Path + "missing.jpg" Then SubPic12.Visible = False
+                                    If LCase(PictureBox12.ImageLocation) = LCase(Path + "Missing.jpg") Then SubPic12.Visible = False
                                 End If
 
                             End If

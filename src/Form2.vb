@@ -420,7 +420,7 @@ Public Class Form2
         ' NoPhoto.jpg from the program folder, and a photo text entered by the user overrides
         ' both. The "Catalog Photo" label shows only for the catalog image.
         If PhotoStatus = "0" Then
-            PictureBox1.ImageLocation = Path & "NoPhoto.jpg"
+            PictureBox1.ImageLocation = Path & "nophoto.jpg"
             CatalogPhoto1.Visible = False
         End If
         If XURL(RecNow) <> Nothing Then

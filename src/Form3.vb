@@ -48,11 +48,11 @@ Public Class Form3
         WebBrowser1.Navigate("about:blank")
         Try
             ' Deletion errors are ignored so closing still returns to the calling window.
-            If My.Computer.FileSystem.FileExists(Form1.Path & "report.html") Then
-                Kill(Form1.Path & "report.html")
+            If My.Computer.FileSystem.FileExists(Form1.Path & "Report.html") Then
+                Kill(Form1.Path & "Report.html")
             End If
-            If My.Computer.FileSystem.FileExists(Form1.Path & "regdatabase.html") Then
-                Kill(Form1.Path & "regdatabase.html")
+            If My.Computer.FileSystem.FileExists(Form1.Path & "RegDatabase.html") Then
+                Kill(Form1.Path & "RegDatabase.html")
             End If
         Catch ex As Exception
         End Try

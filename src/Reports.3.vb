@@ -592,7 +592,7 @@ Partial Public Class Reports
 Leave:
         ' Reached on every path, including the early validation exits and the Catch block, so
         ' discard.dat is always removed after a run.
-        If My.Computer.FileSystem.FileExists(Path & "Discard.dat") = True Then Kill(Path & "Discard.dat")
+        If My.Computer.FileSystem.FileExists(Path & "discard.dat") = True Then Kill(Path & "discard.dat")
 
     End Sub
 

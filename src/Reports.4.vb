@@ -228,7 +228,7 @@ Partial Public Class Reports
             WebBrowser1.Navigate(Path & "sample.html")
         End If
         ' The default preview is shown whatever the status text is.
-        If LCase(Report_Style.Text) = "default" Then WebBrowser1.Navigate(Path & "default.html")
+        If LCase(Report_Style.Text) = "default" Then WebBrowser1.Navigate(Path & "Default.html")
 
     End Sub
 

@@ -41,7 +41,7 @@ Partial Public Class Reports
         If CSign = "4" Then
             CSign = "" & ChrW(165) & ""
         End If
-        WebBrowser1.Navigate(Path & "default.html")
+        WebBrowser1.Navigate(Path & "Default.html")
         ' Pumps messages until the page reports Complete, so the later steps run against a loaded
         ' document; the loop has no other exit.
         Do
@@ -148,7 +148,7 @@ Partial Public Class Reports
                 FileClose(1)
                 Report_Status.Text = "Saved"
                 Report_Color0.Text = Report_Color0.Text
-                WebBrowser1.Navigate(Path & "default.html")
+                WebBrowser1.Navigate(Path & "Default.html")
                 ' These panels are hidden for the default style and shown for the custom one.
                 Panel13.Visible = False
                 Panel14.Visible = False

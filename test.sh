@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Builds the program and its tests, lays out tests/out as an install folder, and runs the tests
+# there under Mono and Xvfb (the program takes its folder from the running executable's).
+set -eo pipefail
+cd "$(dirname "$0")"
+dotnet build tests -v q -nologo
+bash install.sh tests/out
+packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
+cp "$packages"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe* tests/out/
+cd tests/out
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono xunit.console.exe CollectorDatabase.Tests.dll \
+  -noappdomain -parallel none 2>&1 | grep -av '^  at \|7-Zip\|^$' | tee xunit.log
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/echo "tests: $((\1-\3-\4)) passed, \3 failed, \4 skipped"/p' xunit.log | sh

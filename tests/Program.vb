@@ -1,0 +1,78 @@
+Imports System.Reflection
+Imports System.Threading
+Imports Collector_Database
+
+''' <summary>
+''' Runs the program's forms on one thread of their own, as the program does, in the folder the
+''' tests run from, laid out as the install folder. Message boxes are answered as they come, and
+''' their texts kept.
+''' </summary>
+Public Module Program
+    Public ReadOnly Folder As String = Application.StartupPath & "/"
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Buttons to press in the next message boxes, by their text; "OK" or the first by default.</summary>
+    Public ReadOnly Answers As New Queue(Of String)
+    Private Host As Control
+
+    Public Function OnUi(Of T)(f As Func(Of T)) As T
+        If Host Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim ui As New Thread(Sub()
+                                     Host = New Control()
+                                     Host.CreateControl()
+                                     Dim answering As New System.Windows.Forms.Timer With {.Interval = 100}
+                                     AddHandler answering.Tick, AddressOf Answer
+                                     answering.Start()
+                                     ready.Set()
+                                     Application.Run()
+                                 End Sub)
+            ui.SetApartmentState(ApartmentState.STA)
+            ui.IsBackground = True
+            ui.Start()
+            ready.WaitOne()
+        End If
+        Return CType(Host.Invoke(f), T)
+    End Function
+
+    Public Sub OnUi(a As Action)
+        OnUi(Function()
+                 a()
+                 Return True
+             End Function)
+    End Sub
+
+    Private Sub Answer(sender As Object, e As EventArgs)
+        For Each box As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If box.GetType().Name <> "MessageBoxForm" OrElse Not box.Visible Then Continue For
+            Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+            Messages.Add(CStr(box.GetType().GetField("msgbox_text", flags).GetValue(box)))
+            Dim buttons = CType(box.GetType().GetField("buttons", flags).GetValue(box), Button()).Where(Function(b) b IsNot Nothing).ToList()
+            Dim wanted = If(Answers.Count > 0, Answers.Dequeue(), "OK")
+            Dim chosen = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = wanted), buttons(0))
+            chosen.PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Starts the program afresh on a new user's folder: its own state is removed, then Form1 is
+    ''' shown, which runs its startup to the end.
+    ''' </summary>
+    Public Function Start() As Form1
+        Return OnUi(Function()
+                        For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                            open.Dispose()
+                        Next
+                        Global.Collector_Database.My.MyProject.Forms.Form1 = Nothing
+                        For Each name In {"Config.dat", "Database.dat", "Collection.dat", "Generate.idx", "Report.html", "Pass.txt"}
+                            File.Delete(Folder & name)
+                        Next
+                        For Each leftover In Directory.GetDirectories(Folder).Where(Function(d) d.EndsWith("recovery") Or d.EndsWith("Backup"))
+                            Directory.Delete(leftover, True)
+                        Next
+                        Messages.Clear()
+                        Answers.Clear()
+                        Global.Collector_Database.My.MyProject.Forms.Form1.Show()
+                        Return Global.Collector_Database.My.MyProject.Forms.Form1
+                    End Function)
+    End Function
+End Module
