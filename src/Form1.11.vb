@@ -199,7 +199,7 @@ Skip1:      If Searchbox.Text = "." And Len(ASIN(i)) < 5 Then
         ' afterwards.
         If Searchbox.Text = "*" Then Searchbox.Text = "Date Range Search"
         If Mid(Searchbox.Text, 1, 1) = "^" Then Searchbox.Text = "Recent Photography"
-        If Searchbox.Text = "--- ---" Then Searchbox.Text = "Items with Images"
+        If Searchbox.Text = "---" Then Searchbox.Text = "Items with Images"
         If Searchbox.Text = "." Then Searchbox.Text = "Items without ASINs"
         Label10.Text = "Search Results ..."
         MessageBox.Show(Trim(Str(n)) & " items found searching for " & Q & Searchbox.Text & Q)
@@ -226,6 +226,61 @@ Skip1:      If Searchbox.Text = "." And Len(ASIN(i)) < 5 Then
                 If Category.Items(p) = testvalue Or Mid(Category.Items(p), 1, 3) = "ZZ " Then Category.Items.RemoveAt(p) : p = p - 1 Else testvalue = Category.Items(p)
             Loop Until p >= Category.Items.Count - 1
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the search box for words or an ID; SearchOn runs the search.
+    ''' </summary>
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Panel3.Visible = False
+        Panel5.Visible = False
+        Searchbox.Text = Nothing
+        Searchbox.Visible = True
+        Searchbox.BringToFront()
+        Searchbox.Select()
+        SearchOn.Visible = True
+        SearchOn.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the add date range, SearchOn's "*" mode.
+    ''' </summary>
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        Panel3.Visible = False
+        Searchbox.Text = "*"
+        Panel5.Visible = True
+        Panel5.BringToFront()
+        SearchOn.Visible = True
+        SearchOn.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Offers the 10, 20 and 30 day choices of recent photography; Button10 searches.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Panel5.Visible = False
+        Panel3.Visible = True
+        Panel3.BringToFront()
+        Button10.Visible = True
+        Button10.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Searches the items photographed within the chosen days: "^^^" for 10, "^^" for 20, "^" for 30.
+    ''' </summary>
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        Searchbox.Text = "^ Last 30 Days"
+        If RadioButton2.Checked Then Searchbox.Text = "^^ Last 20 Days"
+        If RadioButton1.Checked Then Searchbox.Text = "^^^ Last 10 Days"
+        Button10.Visible = False
+        SearchOn.Visible = True
+        SearchOn.PerformClick()
+    End Sub
+
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        Searchbox.Text = "- Only Items with Images"
+        SearchOn.Visible = True
+        SearchOn.PerformClick()
     End Sub
 
     ''' <summary>
