@@ -46,4 +46,30 @@ Partial Public Class Form1
     Friend WithEvents Book_Button As Button
     Friend WithEvents Label16 As Label
     Friend WithEvents ToolTip2 As ToolTip
+
+    ''' <summary>
+    ''' The toolbar's screens open in Form1's place; each brings Form1 back when it closes.
+    ''' </summary>
+    Private Sub Toolbar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button13.Click, Button14.Click, Button15.Click, Button16.Click, Button18.Click, Book_Button.Click
+        Dim Screen As Form = Form9
+        If sender Is Button14 Then Screen = Registration
+        If sender Is Button15 Then Screen = Help
+        If sender Is Button16 Then Screen = Reports
+        If sender Is Button18 Then Screen = About
+        If sender Is Book_Button Then Screen = Book
+        Me.Visible = False
+        Screen.Visible = True
+        Screen.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Back up to and restore from the internet server are Form9's.
+    ''' </summary>
+    Private Sub Backup_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button25.Click
+        Form9.Button25_Click(sender, e)
+    End Sub
+
+    Private Sub Restore_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button4.Click
+        Form9.Button28_Click(sender, e)
+    End Sub
 End Class

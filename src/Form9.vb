@@ -220,7 +220,7 @@ Public Class Form9
         TextBox8.Text = Mid(Form1.Cfg(25), 7, 6)
     End Sub
 
-    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
+    Friend Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         If Form1.RegStatus <> 1 Then
             MsgBox("Only Collectors with Registered Databases may" & Form1.CR & "back up or retore data to the intenet server.", MsgBoxStyle.Question, "Information")
             Exit Sub
@@ -297,7 +297,7 @@ Public Class Form9
         End If
     End Sub
 
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
+    Friend Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         Dim stsu As String
         stsu = LCase(Form1.Cfg(23).Replace(" ", ""))
         stsu = Strings.Right(stsu, 5)

@@ -11,16 +11,16 @@ Partial Public Class Reports
     ''' Q wraps attribute values in the written HTML and each Report.dat line. S separates the
     ''' fields within those lines.
     ''' </summary>
-    Public Q As String
-    Public S As String
+    Public Q As String = Form1.Q
+    Public S As String = Form1.S
     Public CSign As String
     ''' <summary>
     ''' Edit and SearchText are used from index 1, and both must hold at least 150000 entries for
-    ''' the clears to succeed.
+    ''' the clears to succeed. They and CollChoice are Form1's.
     ''' </summary>
-    Public Edit() As Object
-    Public SearchText() As Object
-    Public CollChoice() As Object
+    Public Edit() As Object = Form1.Edit
+    Public SearchText() As Object = Form1.SearchText
+    Public CollChoice() As Object = Form1.CollChoice
 
     Private Sub CollectionChoice2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CollectionChoice2.SelectedIndexChanged
         ' When the search box holds anything but "search", SearchOff is clicked before the list is

@@ -1,10 +1,10 @@
 Partial Public Class Reports
     Inherits System.Windows.Forms.Form
 
-    Public CR As String 'Carriage return
+    Public CR As String = Form1.CR 'Carriage return
 
     'Jump out on progress
-    Private Sub BuhBye(sender As Object, e As EventArgs)
+    Private Sub BuhBye(sender As Object, e As EventArgs) Handles Me.FormClosing
 
         Form1.Visible = False
         Form1.Visible = True
@@ -205,7 +205,7 @@ Partial Public Class Reports
 
             Do
                 K = K + 1
-                If Mid(Temp, K, 1) = "0" Then Mid(Temp, K, 1) = " "
+                If Mid(Temp, K, 1) = "0" Then Mid(Temp, K, 1) = " " Else Exit Do
             Loop Until Mid(Temp, K + 1, 1) <> "0"
 
             Temp = Trim(Temp)

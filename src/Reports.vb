@@ -14,7 +14,7 @@ Partial Public Class Reports
     ''' Prepares the report screen: resolves paths and currency, loads the preview page, fills the
     ''' collection list from Collection.dat, then selects the Custom style.
     ''' </summary>
-    Private Sub lblstartlbl_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub lblstartlbl_Click(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim rec As Integer = 0
         Dim choice As String
         Form1.FormBack = 3
@@ -43,10 +43,10 @@ Partial Public Class Reports
         End If
         WebBrowser1.Navigate(Path & "Default.html")
         ' Pumps messages until the page reports Complete, so the later steps run against a loaded
-        ' document; the loop has no other exit.
+        ' document. A browser without an engine stays Uninitialized and loads nothing to wait for.
         Do
             Application.DoEvents()
-        Loop Until WebBrowser1.ReadyState = WebBrowserReadyState.Complete
+        Loop Until WebBrowser1.ReadyState = WebBrowserReadyState.Complete Or WebBrowser1.ReadyState = WebBrowserReadyState.Uninitialized
         rec = 0
         ' File number 1 is also used by the style loader, so it must be closed here before a style
         ' is loaded.

@@ -14,6 +14,13 @@ Public Module Program
     Public ReadOnly Answers As New Queue(Of String)
     Private Host As Control
 
+    ''' <summary>The program's forms, as the program reaches them (Form1.X, Reports.X).</summary>
+    Friend ReadOnly Property Screens As Global.Collector_Database.My.MyProject.MyForms
+        Get
+            Return Global.Collector_Database.My.MyProject.Forms
+        End Get
+    End Property
+
     Public Function OnUi(Of T)(f As Func(Of T)) As T
         If Host Is Nothing Then
             Dim ready As New ManualResetEvent(False)
@@ -23,6 +30,7 @@ Public Module Program
                                      Dim answering As New System.Windows.Forms.Timer With {.Interval = 100}
                                      AddHandler answering.Tick, AddressOf Answer
                                      answering.Start()
+                                     AddHandler Application.ThreadException, Sub(s, e) Messages.Add(e.Exception.ToString())
                                      ready.Set()
                                      Application.Run()
                                  End Sub)
@@ -54,25 +62,28 @@ Public Module Program
     End Sub
 
     ''' <summary>
-    ''' Starts the program afresh on a new user's folder: its own state is removed, then Form1 is
-    ''' shown, which runs its startup to the end.
+    ''' Starts the program afresh on a new user's folder, or on one whose Database.dat holds the
+    ''' given lines: its own state is removed, then Form1 is shown, which runs its startup to the end.
     ''' </summary>
-    Public Function Start() As Form1
+    Public Function Start(ParamArray database As String()) As Form1
         Return OnUi(Function()
                         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
                             open.Dispose()
                         Next
-                        Global.Collector_Database.My.MyProject.Forms.Form1 = Nothing
+                        For Each screen In Screens.GetType().GetProperties()
+                            screen.SetValue(Screens, Nothing)
+                        Next
                         For Each name In {"Config.dat", "Database.dat", "Collection.dat", "Generate.idx", "Report.html", "Pass.txt"}
                             File.Delete(Folder & name)
                         Next
                         For Each leftover In Directory.GetDirectories(Folder).Where(Function(d) d.EndsWith("recovery") Or d.EndsWith("Backup"))
                             Directory.Delete(leftover, True)
                         Next
+                        If database.Length > 0 Then File.WriteAllLines(Folder & "Database.dat", database)
                         Messages.Clear()
                         Answers.Clear()
-                        Global.Collector_Database.My.MyProject.Forms.Form1.Show()
-                        Return Global.Collector_Database.My.MyProject.Forms.Form1
+                        Screens.Form1.Show()
+                        Return Screens.Form1
                     End Function)
     End Function
 End Module
