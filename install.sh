@@ -7,7 +7,7 @@ dir=${1:-install}
 mkdir -p "$dir"
 dotnet build src -c Release -v q -nologo -o "$dir" >/dev/null
 rm -f "$dir/msjawa64.dll"
-(cd data && 7za a -bd -t7z "../$dir/msjawa64.dll" * >/dev/null)
+(cd data && 7za a -bd -t7z "../$dir/msjawa64.dll" Master_*.idx Revise.dat >/dev/null)
 cp /usr/lib/p7zip/7za "$dir/msjawa32.dll"
 cp data/*.html data/Contribute "$dir/" 2>/dev/null || true
 cp src/Resources/blank.png "$dir/nophoto.jpg"

@@ -63,6 +63,23 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Looks up collecting sites for the chosen category, in the default browser or in Form3 as
+    ''' Cfg(12) says.
+    ''' </summary>
+    Private Sub Button17_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button17.Click
+        LineIn = "http://www.google.com/search?q=" & Trim(Mid(Category.Text, 1, 100)) & " collecting sites"
+        If Cfg(12) = "1" Then
+            Call Process.Start(LineIn)
+        Else
+            FileOpen(1, Path & "Pass.txt", OpenMode.Output)
+            PrintLine(1, LineIn)
+            FileClose(1)
+            Me.Visible = False
+            Form3.Visible = True
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Back up to and restore from the internet server are Form9's.
     ''' </summary>
     Private Sub Backup_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button25.Click

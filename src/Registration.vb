@@ -225,7 +225,12 @@ Public Class Registration
         PrintLine(1, "The license to use the data and images is exclusively for your own private collection tracking. <br> All copyright, trademarks, and imagery remain the intellectual property of their registered owners.<br>This proprietary compilation of data is protected by United States copyright laws against unauthorized use or distribution.<br>The database applications for Windows and for Android have been developed specifically for this use and may not be engineered for any other purpose.")
         PrintLine(1, "</body></html>")
         FileClose(1)
-        Process.Start(ComputerFile)
+        If Form1.Cfg(12) = "1" Then
+            Process.Start(ComputerFile)
+        Else
+            Me.Visible = False
+            Form3.Visible = True
+        End If
 
     End Sub
 
