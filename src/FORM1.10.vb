@@ -492,7 +492,7 @@ Partial Public Class Form1
                 ' are written back as read.
                 FileOpen(200, Path & "Generate.idx", OpenMode.Input, , OpenShare.Shared)
                 For XG As Integer = 1 To 13
-                    Input(200, Genfile(XG))
+                    Genfile(XG) = LineInput(200)
                 Next XG
                 FileClose(200)
                 Genfile(5) = Trim(Str(Col01))
@@ -754,7 +754,7 @@ TerraZero:
                 Next iz
                 FileOpen(200, Path & "Generate.idx", OpenMode.Input, , OpenShare.Shared)
                 For XG As Integer = 1 To 13
-                    Input(200, Genfile(XG))
+                    Genfile(XG) = LineInput(200)
                 Next XG
                 FileClose(200)
                 Genfile(5) = Trim(Str(Col01))

@@ -318,7 +318,7 @@ JumpToEndCode:
 
         End If
 
-        If WorkBox.Text = "Catalog" Or ActionBox.Text = "Edit Item" Then
+        If WorkBox.Text = "Catalog" Or ActionBox.Text = "Edit Items" Then
 
             CheckBox1.BackColor = Color.Transparent
 
@@ -335,7 +335,7 @@ JumpToEndCode:
             CheckBox12.BackColor = Color.Transparent
         End If
 
-        If ActionBox.Text = "Report Information" And PictureBox1.Visible = True Then
+        If ActionBox.Text = "Contribute Information" And PictureBox1.Visible = True Then
 
             MessageBox.Show("Please checkmark one item and press" & CR & "button at the right to generate form for you" & CR & "to submit. (Internet connection required.)")
         End If
@@ -489,7 +489,7 @@ JumpToEndCode:
         End If
         ' Only the checked box shows green and all others go transparent. This only changes
         ' colors; the other boxes are not unchecked.
-        If ActionBox.Text = "Edit Item" And CheckBox1.Checked = True Then
+        If ActionBox.Text = "Edit Items" And CheckBox1.Checked = True Then
             CheckBox1.BackColor = Color.Green
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent
@@ -532,7 +532,7 @@ JumpToEndCode:
             CheckBox2.BackColor = Color.Transparent
             FullText2.BackColor = Color.White
         End If
-        If ActionBox.Text = "Edit Item" And CheckBox2.Checked = True Then
+        If ActionBox.Text = "Edit Items" And CheckBox2.Checked = True Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Green
             CheckBox3.BackColor = Color.Transparent
@@ -576,7 +576,7 @@ JumpToEndCode:
             CheckBox3.BackColor = Color.Transparent
             FullText3.BackColor = Color.White
         End If
-        If ActionBox.Text = "Edit Item" And CheckBox3.Checked = True Then
+        If ActionBox.Text = "Edit Items" And CheckBox3.Checked = True Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Green
@@ -621,7 +621,7 @@ JumpToEndCode:
             CheckBox4.BackColor = Color.Transparent
             FullText4.BackColor = Color.White
         End If
-        If ActionBox.Text = "Edit Item" And CheckBox4.Checked = True Then
+        If ActionBox.Text = "Edit Items" And CheckBox4.Checked = True Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent

@@ -34,7 +34,7 @@ Partial Public Class Form1
 
         ' In edit mode only the row just checked shows green. The other rows are only recoloured
         ' and their Checked state is left as is.
-        If ActionBox.Text = "Edit Item" And CheckBox5.Checked Then
+        If ActionBox.Text = "Edit Items" And CheckBox5.Checked Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent
@@ -72,7 +72,7 @@ Partial Public Class Form1
             CheckBox6.BackColor = Color.Transparent
             FullText6.BackColor = Color.White
         End If
-        If ActionBox.Text = "Edit Item" And CheckBox6.Checked Then
+        If ActionBox.Text = "Edit Items" And CheckBox6.Checked Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent
@@ -111,7 +111,7 @@ Partial Public Class Form1
             FullText7.BackColor = Color.White
         End If
 
-        If ActionBox.Text = "Edit Item" And CheckBox7.Checked Then
+        If ActionBox.Text = "Edit Items" And CheckBox7.Checked Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent
@@ -150,7 +150,7 @@ Partial Public Class Form1
             FullText8.BackColor = Color.White
         End If
 
-        If ActionBox.Text = "Edit Item" And CheckBox8.Checked Then
+        If ActionBox.Text = "Edit Items" And CheckBox8.Checked Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent
@@ -189,7 +189,7 @@ Partial Public Class Form1
             FullText9.BackColor = Color.White
         End If
 
-        If ActionBox.Text = "Edit Item" And CheckBox9.Checked Then
+        If ActionBox.Text = "Edit Items" And CheckBox9.Checked Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent
@@ -228,7 +228,7 @@ Partial Public Class Form1
             FullText10.BackColor = Color.White
         End If
 
-        If ActionBox.Text = "Edit Item" And CheckBox10.Checked Then
+        If ActionBox.Text = "Edit Items" And CheckBox10.Checked Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent
@@ -266,7 +266,7 @@ Partial Public Class Form1
             CheckBox11.BackColor = Color.Transparent
             FullText11.BackColor = Color.White
         End If
-        If ActionBox.Text = "Edit Item" And CheckBox11.Checked Then
+        If ActionBox.Text = "Edit Items" And CheckBox11.Checked Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent
@@ -305,7 +305,7 @@ Partial Public Class Form1
             FullText12.BackColor = Color.White
         End If
 
-        If ActionBox.Text = "Edit Item" And CheckBox12.Checked Then
+        If ActionBox.Text = "Edit Items" And CheckBox12.Checked Then
             CheckBox1.BackColor = Color.Transparent
             CheckBox2.BackColor = Color.Transparent
             CheckBox3.BackColor = Color.Transparent

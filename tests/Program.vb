@@ -42,6 +42,20 @@ Public Module Program
         Return CType(Host.Invoke(f), T)
     End Function
 
+    ''' <summary>Clicks a control as a user does, Button or PictureBox alike.</summary>
+    Public Sub Click(target As Control)
+        target.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Picks Category, Manufacturer and Group by their names, as a user picks them in turn.</summary>
+    Public Sub Browse(main As Form1, ParamArray names As String())
+        Dim boxes = {main.Category, main.Manufacturer, main.Group}
+        For i = 0 To names.Length - 1
+            Dim box = boxes(i)
+            box.SelectedIndex = box.Items.Cast(Of String).ToList().FindIndex(Function(t) t.StartsWith(names(i) & " "))
+        Next
+    End Sub
+
     Public Sub OnUi(a As Action)
         OnUi(Function()
                  a()
