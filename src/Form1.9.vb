@@ -238,4 +238,156 @@ Partial Public Class Form1
             CheckBox12.Checked = False
         End If
     End Sub
+
+    ''' <summary>
+    ''' Slots 1 to 10 pass their number in PassVar02 and let DescClick build their hover card.
+    ''' </summary>
+    Private Sub PictureBox_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseHover, PictureBox2.MouseHover, PictureBox3.MouseHover, PictureBox4.MouseHover, PictureBox5.MouseHover, PictureBox6.MouseHover, PictureBox7.MouseHover, PictureBox8.MouseHover, PictureBox9.MouseHover, PictureBox10.MouseHover
+        PassVar02 = Val(Mid(sender.Name, 11))
+        DescClick.Checked = True
+    End Sub
+
+    ''' <summary>
+    ''' DescClick acts as a trigger: checking it builds the hover card of slot PassVar02, the same
+    ''' card as slot 11's, then clears itself.
+    ''' </summary>
+    Private Sub DescClick_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DescClick.CheckedChanged
+        If DescClick.Checked = False Then Exit Sub
+        DescClick.Checked = False
+        Dim N As Integer = PassVar02
+        Dim ItemDesc As RichTextBox = Controls.Find("ItemDesc" & Format(N, "00"), True)(0)
+        Dim Card As RichTextBox = Controls.Find("RichTextBox" & N, True)(0)
+        If ItemDesc.Text = Nothing Then Exit Sub
+        If Label1.Text = "Manufacturer" Then
+            LineIn = HC(N)
+            HC(N) = HM(N)
+            HM(N) = LineIn
+        End If
+        ItemDesc.Visible = False
+        Card.Visible = True
+        Card.Text = Nothing
+        Card.SelectionFont = New Drawing.Font("Arial", 10, FontStyle.Bold)
+        Card.SelectionColor = Color.Red
+        Card.SelectedText = HC(N) & CR
+        If Len(HM(N)) > 1 Then
+            HM(N) = HM(N).Replace("- ", "")
+            If Len(HM(N)) > 1 Then
+                Card.SelectionFont = New Drawing.Font("Arial", 8, FontStyle.Bold)
+                Card.SelectionColor = Color.Blue
+                Card.SelectedText = HM(N) & CR
+            End If
+        End If
+        Card.SelectedText = CR
+        If Len(HG(N)) > 1 Then
+            Card.SelectionFont = New Drawing.Font("Arial", 8, FontStyle.Bold)
+            Card.SelectionColor = Color.Gray
+            Card.SelectedText = HG(N) & CR
+            Card.SelectedText = CR
+        End If
+        Card.SelectionFont = New Drawing.Font("Arial", 8, FontStyle.Regular)
+        Card.SelectionColor = Color.Black
+        Card.SelectionBullet = True
+        Card.SelectedText = HN(N) & vbCr
+        Card.SelectionBullet = False
+        If HX(N) <> Nothing Then
+            Card.SelectionFont = New Drawing.Font("Arial", 8, FontStyle.Regular)
+            Card.SelectionColor = Color.Black
+            Card.SelectedText = HX(N) & vbCr
+        End If
+        Card.SelectedText = CR
+        Card.SelectedText = HV(N)
+        If HD(N) <> Nothing Then
+            Card.SelectedText = CR
+            Card.SelectionFont = New Drawing.Font("Arial", 8, FontStyle.Italic)
+            Card.SelectionColor = Color.DodgerBlue
+            Card.SelectedText = HD(N)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A click on a tile's picture passes its number in PassVar02 and lets PhotoClick open it.
+    ''' </summary>
+    Private Sub PictureBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click, PictureBox2.Click, PictureBox3.Click, PictureBox4.Click, PictureBox5.Click, PictureBox6.Click, PictureBox7.Click, PictureBox8.Click, PictureBox9.Click, PictureBox10.Click, PictureBox11.Click, PictureBox12.Click
+        PassVar02 = Val(Mid(sender.Name, 11))
+        PhotoClick.Checked = True
+    End Sub
+
+    ''' <summary>
+    ''' PhotoClick acts as a trigger: checking it writes Pass.txt for slot PassVar02 in Form4's
+    ''' layout (picture, record, photo mask, then the description lines) and shows Form4 in this
+    ''' form's place, then clears itself. An empty slot opens nothing.
+    ''' </summary>
+    Private Sub PhotoClick_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PhotoClick.CheckedChanged
+        If PhotoClick.Checked = False Then Exit Sub
+        PhotoClick.Checked = False
+        Dim N As Integer = PassVar02
+        If TTPass(N) = Nothing Then Exit Sub
+        FileOpen(1, Path & "Pass.txt", OpenMode.Output)
+        PrintLine(1, CType(Controls.Find("PictureBox" & N, True)(0), PictureBox).ImageLocation)
+        PrintLine(1, Trim(Controls.Find("RecNo" & N, True)(0).Text))
+        PrintLine(1, XImgAll(N))
+        PrintLine(1, TTPass(N))
+        FileClose(1)
+        Me.Visible = False
+        Form4.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' The lower captions point to the top label, which swaps the leading field.
+    ''' </summary>
+    Private Sub Label2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.Click, Label3.Click
+        Label1_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the two captions in the places Label1_Click gives them whenever their texts are set.
+    ''' </summary>
+    Private Sub Label2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.TextChanged
+        If Mid(Trim(Label1.Text), 1, 1) = "C" Then
+            Label1.Left = 30
+            Label2.Left = 2
+        End If
+        If Mid(Trim(Label1.Text), 1, 1) = "M" Then
+            Label1.Left = 2
+            Label2.Left = 30
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lockon and LockOff check and clear Magic, which lists every item of the chosen category.
+    ''' </summary>
+    Private Sub Lockon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lockon.Click
+        If Magic.Enabled Then Magic.Checked = True
+    End Sub
+
+    Private Sub LockOff_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LockOff.Click
+        Magic.Checked = False
+    End Sub
+
+    Private Sub Magic_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Magic.CheckedChanged
+        LockOff.Visible = Magic.Checked
+        Lockon.Visible = Not Magic.Checked
+        Manufacturer.Enabled = Not Magic.Checked
+        Group.Enabled = Not Magic.Checked
+        If Category.Text <> Nothing Then Category_SelectedIndexChanged(sender, e)
+    End Sub
+
+    Private Sub Button12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button12.Click
+        PhotosOff.Checked = Not PhotosOff.Checked
+    End Sub
+
+    ''' <summary>
+    ''' A click on a catalog ID copies it, as Label11 copies the selection.
+    ''' </summary>
+    Private Sub BookPhoto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BookPhoto1.Click, BookPhoto2.Click, BookPhoto3.Click, BookPhoto4.Click, BookPhoto5.Click, BookPhoto6.Click, BookPhoto7.Click, BookPhoto8.Click, BookPhoto9.Click, BookPhoto10.Click, BookPhoto11.Click, BookPhoto12.Click
+        If Trim(sender.Text) <> Nothing Then My.Computer.Clipboard.SetText(Trim(sender.Text))
+    End Sub
+
+    ''' <summary>
+    ''' Submits updates for the tile's selection through the Contribute action of Button1.
+    ''' </summary>
+    Private Sub Update_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Update01.Click, Update02.Click, Update03.Click, Update04.Click, Update05.Click, Update06.Click, Update07.Click, Update08.Click, Update09.Click, Update10.Click, Update11.Click, Update12.Click
+        ActionBox.Text = "Contribute Information"
+        Button1_Click_1(sender, e)
+    End Sub
 End Class

@@ -42,25 +42,30 @@ Public Module Program
         Return CType(Host.Invoke(f), T)
     End Function
 
+    Public Sub OnUi(a As Action)
+        OnUi(Function()
+                 a()
+                 Return True
+             End Function)
+    End Sub
+
     ''' <summary>Clicks a control as a user does, Button or PictureBox alike.</summary>
     Public Sub Click(target As Control)
-        target.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+        Raise(target, "OnClick")
+    End Sub
+
+    ''' <summary>Raises a control's event through its On method, e.g. "OnMouseHover".</summary>
+    Public Sub Raise(target As Control, method As String)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Picks Category, Manufacturer and Group by their names, as a user picks them in turn.</summary>
     Public Sub Browse(main As Form1, ParamArray names As String())
         Dim boxes = {main.Category, main.Manufacturer, main.Group}
         For i = 0 To names.Length - 1
-            Dim box = boxes(i)
-            box.SelectedIndex = box.Items.Cast(Of String).ToList().FindIndex(Function(t) t.StartsWith(names(i) & " "))
+            Dim name = names(i)
+            boxes(i).SelectedIndex = boxes(i).Items.Cast(Of String).ToList().FindIndex(Function(t) t.StartsWith(name & " "))
         Next
-    End Sub
-
-    Public Sub OnUi(a As Action)
-        OnUi(Function()
-                 a()
-                 Return True
-             End Function)
     End Sub
 
     Private Sub Answer(sender As Object, e As EventArgs)
@@ -77,9 +82,24 @@ Public Module Program
 
     ''' <summary>
     ''' Starts the program afresh on a new user's folder, or on one whose Database.dat holds the
-    ''' given lines: its own state is removed, then Form1 is shown, which runs its startup to the end.
+    ''' given lines: its own state is removed, then the program is launched.
     ''' </summary>
     Public Function Start(ParamArray database As String()) As Form1
+        For Each name In {"Config.dat", "Database.dat", "Collection.dat", "Generate.idx", "Report.html", "Pass.txt"}
+            File.Delete(Folder & name)
+        Next
+        For Each leftover In Directory.GetDirectories(Folder).Where(Function(d) d.EndsWith("recovery") Or d.EndsWith("Backup"))
+            Directory.Delete(leftover, True)
+        Next
+        If database.Length > 0 Then File.WriteAllLines(Folder & "Database.dat", database)
+        Return Launch()
+    End Function
+
+    ''' <summary>
+    ''' Closes every screen and shows Form1 anew, which runs its startup to the end on the folder
+    ''' as it is.
+    ''' </summary>
+    Public Function Launch() As Form1
         Return OnUi(Function()
                         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
                             open.Dispose()
@@ -87,13 +107,6 @@ Public Module Program
                         For Each screen In Screens.GetType().GetProperties()
                             screen.SetValue(Screens, Nothing)
                         Next
-                        For Each name In {"Config.dat", "Database.dat", "Collection.dat", "Generate.idx", "Report.html", "Pass.txt"}
-                            File.Delete(Folder & name)
-                        Next
-                        For Each leftover In Directory.GetDirectories(Folder).Where(Function(d) d.EndsWith("recovery") Or d.EndsWith("Backup"))
-                            Directory.Delete(leftover, True)
-                        Next
-                        If database.Length > 0 Then File.WriteAllLines(Folder & "Database.dat", database)
                         Messages.Clear()
                         Answers.Clear()
                         Screens.Form1.Show()
