@@ -5,7 +5,7 @@ set -e
 cd "$(dirname "$0")"
 dir=${1:-install}
 mkdir -p "$dir"
-dotnet build src -c Release -v q -nologo -o "$dir" >/dev/null
+dotnet build src -c Release -v q -nologo -clp:ErrorsOnly -o "$dir" >/dev/null
 rm -f "$dir/msjawa64.dll"
 (cd data && 7za a -bd -t7z "../$dir/msjawa64.dll" Master_*.idx Revise.dat >/dev/null)
 cp /usr/lib/p7zip/7za "$dir/msjawa32.dll"

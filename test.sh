@@ -3,10 +3,10 @@
 # there under Mono and Xvfb (the program takes its folder from the running executable's).
 set -eo pipefail
 cd "$(dirname "$0")"
-dotnet build tests -v q -nologo
+dotnet build tests -v q -nologo -clp:ErrorsOnly
 bash install.sh tests/out
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
-cp "$packages"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe* tests/out/
+cp "$packages"/xunit.runner.console/2.9.3/tools/net48/* tests/out/
 cd tests/out
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono xunit.console.exe CollectorDatabase.Tests.dll \
   -noappdomain -parallel none 2>&1 | grep -av '^  at \|7-Zip\|^$' | tee xunit.log

@@ -228,6 +228,7 @@ Partial Public Class Form1
         Key_Store()
         RID = PassKey
         PassKey = ""
+        Temp = Rocket & "\"
         If My.Computer.FileSystem.DirectoryExists(Temp & "recovery") = False Then My.Computer.FileSystem.CreateDirectory(Temp & "recovery")
         Temp = Temp & "recovery\"
         If My.Computer.FileSystem.FileExists(Path & "Config.dat") Then

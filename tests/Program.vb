@@ -88,7 +88,7 @@ Public Module Program
         For Each name In {"Config.dat", "Database.dat", "Collection.dat", "Generate.idx", "Report.html", "Pass.txt"}
             File.Delete(Folder & name)
         Next
-        For Each leftover In Directory.GetDirectories(Folder).Where(Function(d) d.EndsWith("recovery") Or d.EndsWith("Backup"))
+        For Each leftover In {Folder & "Backup", Path.Combine(Path.GetTempPath(), "recovery")}.Where(AddressOf Directory.Exists)
             Directory.Delete(leftover, True)
         Next
         If database.Length > 0 Then File.WriteAllLines(Folder & "Database.dat", database)
