@@ -8,6 +8,14 @@ bash install.sh tests/out
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 cp "$packages"/xunit.runner.console/2.9.3/tools/net48/* tests/out/
 cd tests/out
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" mono xunit.console.exe CollectorDatabase.Tests.dll \
-  -noappdomain -parallel none 2>&1 | grep -av '^  at \|7-Zip\|^$' | tee xunit.log
+# Xvfb picks a free display itself and writes its number once it is ready.
+rm -f xvfb.display
+Xvfb -displayfd 1 -screen 0 1600x1000x24 -nolisten tcp > xvfb.display 2>/dev/null &
+xvfb=$!
+trap 'kill $xvfb' EXIT
+for i in $(seq 100); do [ -s xvfb.display ] && break; sleep 0.1; done
+status=0
+DISPLAY=:$(cat xvfb.display) MONO_IOMAP=all mono xunit.console.exe CollectorDatabase.Tests.dll \
+  -noappdomain -parallel none 2>&1 | grep -av '^  at \|7-Zip\|^$' | tee xunit.log || status=$?
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/echo "tests: $((\1-\3-\4)) passed, \3 failed, \4 skipped"/p' xunit.log | sh
+exit $status
