@@ -28,6 +28,22 @@ Public Class BrowseTests
     End Sub
 
     <Fact>
+    Public Sub ClickingACaptionLetsTheManufacturerLead()
+        Dim main = Start()
+        Dim swapped = OnUi(Function()
+                               Click(main.Label2)
+                               Browse(main, "Acme Toys", "Action Figures", "Series One")
+                               Return {main.Label1.Text, main.Label1.Left.ToString(), main.XName(1)}
+                           End Function)
+        Assert.Equal({"Manufacturer", "2", "Captain Nova^^^"}, swapped)
+        Assert.Equal({"Category", "30"}, OnUi(Function()
+                                                  main.WorkBox.Text = ""
+                                                  main.WorkBox.Text = "Catalog"
+                                                  Return {main.Label1.Text, main.Label1.Left.ToString()}
+                                              End Function))
+    End Sub
+
+    <Fact>
     Public Sub HoveringATileShowsItsCard()
         Dim main = Start()
         Dim card = OnUi(Function()
