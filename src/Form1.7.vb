@@ -609,7 +609,7 @@ Partial Public Class Form1
                         End If
                     Next
 
-                    ' Photo 'a' is tried first. An empty Registration.SubExp gives NoPhoto.jpg,
+                    ' Photo 'a' is tried first. An empty Registration.SubExp gives nophoto.jpg,
                     ' and a missing or all-dash image field gives Missing.jpg, which wins because
                     ' it is checked last.
                     ImgName = ImgPath + LCase(AR) + "a.jpg"

@@ -417,7 +417,7 @@ Public Class Form2
         PictureBox1.ImageLocation = ImagePath & LCase(XImg(RecNow)) & "a.jpg"
         CatalogPhoto1.Visible = True
         ' Order matters. The catalog image is set first, PhotoStatus "0" replaces it with
-        ' NoPhoto.jpg from the program folder, and a photo text entered by the user overrides
+        ' nophoto.jpg from the program folder, and a photo text entered by the user overrides
         ' both. The "Catalog Photo" label shows only for the catalog image.
         If PhotoStatus = "0" Then
             PictureBox1.ImageLocation = Path & "nophoto.jpg"
