@@ -23,6 +23,8 @@ Public Module Program
 
     Public Function OnUi(Of T)(f As Func(Of T)) As T
         If Host Is Nothing Then
+            ' Pictures load through the thread pool: a test thread waiting on the UI must not starve it.
+            ThreadPool.SetMinThreads(16, 16)
             Dim ready As New ManualResetEvent(False)
             Dim ui As New Thread(Sub()
                                      Host = New Control()
@@ -42,6 +44,26 @@ Public Module Program
         Return CType(Host.Invoke(f), T)
     End Function
 
+    ''' <summary>
+    ''' Lets the pictures being loaded finish, as they do before a user clicks again: Mono's
+    ''' PictureBox refuses a new address while it still loads the last one.
+    ''' </summary>
+    Public Sub Settle()
+        Dim download = GetType(PictureBox).GetField("image_download", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim until = Date.Now.AddSeconds(10)
+        Do
+            Application.DoEvents()
+            Dim loading = Application.OpenForms.Cast(Of Form).SelectMany(AddressOf AllControls).OfType(Of PictureBox)().
+                Any(Function(p) TypeOf download?.GetValue(p) Is Net.WebClient AndAlso CType(download.GetValue(p), Net.WebClient).IsBusy)
+            If Not loading Then Exit Do
+            Thread.Sleep(10)
+        Loop Until Date.Now > until
+    End Sub
+
+    Private Function AllControls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
     Public Sub OnUi(a As Action)
         OnUi(Function()
                  a()
@@ -56,6 +78,7 @@ Public Module Program
 
     ''' <summary>Raises a control's event through its On method, e.g. "OnMouseHover".</summary>
     Public Sub Raise(target As Control, method As String)
+        Settle()
         target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
     End Sub
 
@@ -66,6 +89,7 @@ Public Module Program
             Dim name = names(i)
             boxes(i).SelectedIndex = boxes(i).Items.Cast(Of String).ToList().FindIndex(Function(t) t.StartsWith(name & " "))
         Next
+        Settle()
     End Sub
 
     Private Sub Answer(sender As Object, e As EventArgs)
