@@ -39,5 +39,9 @@ Public Class StartupTests
         Assert.Equal({"Collection", "Spares", "Wanted"}, File.ReadAllLines(Folder & "Collection.dat"))
         Assert.StartsWith("000131201000000", File.ReadAllLines(Folder & "Database.dat")(0))
         Assert.False(File.Exists(Folder & "Master_Rec.idx"))
+        ' The toolbar's ends, Options and About, lie inside the window, where a user can click them.
+        For Each button In {main.Button13, main.Button18}
+            Assert.True(OnUi(Function() main.ClientRectangle.Contains(main.RectangleToClient(button.RectangleToScreen(button.ClientRectangle)))), button.Name)
+        Next
     End Sub
 End Class
