@@ -232,6 +232,7 @@ Skip1:      If Searchbox.Text = "." And Len(ASIN(i)) < 5 Then
     ''' Opens the search box for words or an ID; SearchOn runs the search.
     ''' </summary>
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        HideSearchButtons()
         Panel3.Visible = False
         Panel5.Visible = False
         Searchbox.Text = Nothing
@@ -246,6 +247,7 @@ Skip1:      If Searchbox.Text = "." And Len(ASIN(i)) < 5 Then
     ''' Opens the add date range, SearchOn's "*" mode.
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        HideSearchButtons()
         Panel3.Visible = False
         Searchbox.Text = "*"
         Panel5.Visible = True
@@ -258,6 +260,7 @@ Skip1:      If Searchbox.Text = "." And Len(ASIN(i)) < 5 Then
     ''' Offers the 10, 20 and 30 day choices of recent photography; Button10 searches.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        HideSearchButtons()
         Panel5.Visible = False
         Panel3.Visible = True
         Panel3.BringToFront()
@@ -278,9 +281,21 @@ Skip1:      If Searchbox.Text = "." And Len(ASIN(i)) < 5 Then
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        HideSearchButtons()
         Searchbox.Text = "- Only Items with Images"
         SearchOn.Visible = True
         SearchOn.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' An open search hides the buttons that open one, so SearchOn, SearchOff and Button06 stand
+    ''' in their places until SearchOff shows them again.
+    ''' </summary>
+    Private Sub HideSearchButtons()
+        Button2.Visible = False
+        Button8.Visible = False
+        Button9.Visible = False
+        Button11.Visible = False
     End Sub
 
     ''' <summary>

@@ -17,8 +17,11 @@ Public Class SearchTests
         Assert.Equal({"Nebula Queen", "Queen Checklist Card"}, found)
         Assert.Equal("2 items found searching for ""queen""", Messages.Last())
         Assert.Equal(2, OnUi(Function() main.Category.Items.Count))
+        ' A user reaches SearchOff and Button06 in the places of the buttons that open a search.
+        Dim reached = OnUi(Function() {main.SearchOff, main.Button06}.Select(Function(b) main.Panel8.GetChildAtPoint(New Drawing.Point(b.Left + b.Width \ 2, b.Top + b.Height \ 2), GetChildAtPointSkip.Invisible)).ToArray())
+        Assert.Equal(New Control() {main.SearchOff, main.Button06}, reached)
         Dim restored = OnUi(Function()
-                                main.SearchOff.PerformClick()
+                                Click(reached(0))
                                 Return Names(main)
                             End Function)
         Assert.Equal(32, restored.Length)
