@@ -74,6 +74,7 @@ Partial Public Class Form1
             FileOpen(1, Path & "Pass.txt", OpenMode.Output)
             PrintLine(1, LineIn)
             FileClose(1)
+            FormBack = 1
             Me.Visible = False
             Form3.Visible = True
         End If

@@ -69,6 +69,20 @@ Public Class ScreensTests
     End Sub
 
     <Fact>
+    Public Sub CommunityLooksUpTheCategorysSitesAndClosingItReturnsToTheMainWindow()
+        Dim main = Start()
+        OnUi(Sub()
+                 main.Button15.PerformClick()
+                 Screens.Help.Close()
+                 Browse(main, "Vehicles")
+                 main.Button17.PerformClick()
+             End Sub)
+        Assert.EndsWith("q=Vehicles collecting sites", File.ReadAllLines(Folder & "Pass.txt")(0))
+        OnUi(Sub() Screens.Form3.Close())
+        Assert.True(OnUi(Function() main.Visible))
+    End Sub
+
+    <Fact>
     Public Sub AboutShowsTheCatalogCounts()
         Dim main = Start()
         Dim counts = OnUi(Function()
