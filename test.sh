@@ -16,8 +16,9 @@ trap 'kill $xvfb; wait $xvfb' EXIT
 for i in $(seq 100); do [ -s xvfb.display ] && break; sleep 0.1; done
 status=0
 # Web addresses go to a closed port on this machine, so the unreachable servers fail at once;
-# fonts.conf gives the forms' font its stand-in, as the start command does.
-DISPLAY=:$(cat xvfb.display) FONTCONFIG_FILE=$PWD/fonts.conf MONO_IOMAP=all http_proxy=http://127.0.0.1:9 mono --debug xunit.console.exe CollectorDatabase.Tests.dll \
+# fonts.conf gives the forms' font its stand-in, as the start command does; stubs/ftp.sh serves
+# the program's uploads in tests/out/ftp.
+DISPLAY=:$(cat xvfb.display) FONTCONFIG_FILE=$PWD/fonts.conf MONO_IOMAP=all http_proxy=http://127.0.0.1:9 bash ../../stubs/ftp.sh mono --debug xunit.console.exe CollectorDatabase.Tests.dll \
   -noappdomain -parallel none 2>&1 | grep -av '^  at \|7-Zip\|^$' | tee xunit.log || status=$?
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/echo "tests: $((\1-\3-\4)) passed, \3 failed, \4 skipped"/p' xunit.log | sh
 exit $status

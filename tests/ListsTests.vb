@@ -104,24 +104,23 @@ Public Class ListsTests
     End Sub
 
     <Fact>
-    Public Sub ContributeFillsItsPageFromTheSelection()
+    Public Sub ContributeUploadsItsPageFromTheSelectionAndShowsIt()
         Dim main = Start()
-        Dim thrown = OnUi(Function()
-                              main.eaddress = "sam@example.com"
-                              Browse(main, "Vehicles", "Orbit Playthings", "Deluxe Vehicles")
-                              Try
-                                  Act(main, "Contribute Information", main.CheckBox1)
-                              Catch ex As Exception
-                                  Return ex.InnerException
-                              End Try
-                              Return Nothing
-                          End Function)
-        Dim page = File.ReadAllText(Folder & "Contribute.html")
+        Dim served = Folder & "ftp/Contribute.html"
+        File.Delete(served)
+        OnUi(Sub()
+                 main.eaddress = "sam@example.com"
+                 Browse(main, "Vehicles", "Orbit Playthings", "Deluxe Vehicles")
+                 Act(main, "Contribute Information", main.CheckBox1)
+             End Sub)
+        Dim page = File.ReadAllText(served)
         For Each expected In {"value=""Vehicles""", "value=""Orbit Playthings""", "value=""Deluxe Vehicles""", "value=""sam@example.com"""}
             Assert.Contains(expected, page)
         Next
         Assert.DoesNotContain("***", page)
-        Assert.NotNull(thrown)
+        Assert.Equal("http://www.WelviLio.net/database/contribute/Contribute/Contribute.html", File.ReadAllLines(Folder & "Pass.txt")(0))
+        OnUi(Sub() Screens.Form3.Close())
+        Assert.True(OnUi(Function() main.Visible))
     End Sub
 
     <Fact>
