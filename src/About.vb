@@ -7,10 +7,10 @@ Public Class About
         If InStr(Path, "\bin\") > 0 Then Path = "C:\Collection\"
         If Microsoft.VisualBasic.Right(Path, 1) <> "\" Then Path = Path & "\"
         ' Generate.idx must hold these values one per line in exactly this order. If the file is
-        ' short, reading stops at the first missing line and the remaining labels keep their
-        ' earlier text.
-        FileOpen(200, Path & "Generate.idx", OpenMode.Input)
+        ' short or missing, reading stops at the first missing line and the remaining labels keep
+        ' their earlier text.
         Try
+            FileOpen(200, Path & "Generate.idx", OpenMode.Input)
             CountCats.Text = LineInput(200)
             CountMfgs.Text = LineInput(200)
             CountTotl.Text = LineInput(200)

@@ -71,12 +71,19 @@ Public Class Book
             Try
                 Do
                     'GET IMAGE FROM INTERNET
-                    Dim ImageRequest As System.Net.HttpWebRequest = Net.WebRequest.Create("http://www.figurearchive.example/mdp/" & ID(NowOnPic) & "a.jpg")
-                    ImageRequest.Method = "GET"
-                    ImageRequest.Accept = "image/*"
-                    Dim Response As System.Net.HttpWebResponse = ImageRequest.GetResponse
-                    Dim SocketStream As System.IO.Stream = Response.GetResponseStream
-                    Dim PortraitPic As New Bitmap(SocketStream)
+                    ' A picture that cannot be downloaded takes the Missing.jpg placeholder, so the
+                    ' rest of the page is still laid out.
+                    Dim PortraitPic As Bitmap
+                    Try
+                        Dim ImageRequest As System.Net.HttpWebRequest = Net.WebRequest.Create("http://www.figurearchive.example/mdp/" & ID(NowOnPic) & "a.jpg")
+                        ImageRequest.Method = "GET"
+                        ImageRequest.Accept = "image/*"
+                        Dim Response As System.Net.HttpWebResponse = ImageRequest.GetResponse
+                        Dim SocketStream As System.IO.Stream = Response.GetResponseStream
+                        PortraitPic = New Bitmap(SocketStream)
+                    Catch
+                        PortraitPic = New Bitmap(IO.File.OpenRead(Form1.Path & "Missing.jpg"))
+                    End Try
 
                     IW(NowOnPic) = PortraitPic.Width
                     IH(NowOnPic) = PortraitPic.Height
@@ -112,8 +119,9 @@ Public Class Book
                 Loop Until NowOnPic > MaxPics Or RX = 4
                 PageEnd(NowOnPage) = NowOnPic - 1
                 ' The picture that would have opened a fourth row was counted but not placed. It
-                ' becomes the first picture of the next page and is also this page's PageEnd.
-                PageStart(NowOnPage + 1) = NowOnPic - 1
+                ' becomes the first picture of the next page and is also this page's PageEnd. Only
+                ' a page that has such a picture has a next page.
+                If RX = 4 Then PageStart(NowOnPage + 1) = NowOnPic - 1
 
             Catch
             End Try
@@ -126,7 +134,11 @@ Public Class Book
             LastPage = PageEnd(NowOnPage)
             ' On any page but the last, PageEnd is that overflow picture, so display stops one
             ' short of it.
-            If PageEnd(NowOnPage) <> MaxPics Then LastPage = PageEnd(NowOnPage) - 1
+            If PageStart(NowOnPage + 1) > 0 Then LastPage = PageEnd(NowOnPage) - 1
+            ' A page shown again, as on a resize, takes its row count and right edge from its
+            ' last picture.
+            RX = (RPx(LastPage) - 35) / (BoxHeight + 27) + 1
+            ColPos = CPx(LastPage) + IA(LastPage) + 10
             For X = PageStart(NowOnPage) To LastPage
                 PB(X).Top = RPx(X)
                 PB(X).Left = CPx(X)
@@ -147,7 +159,7 @@ Padding:        If Len(LBL(X).Text) < 5 Then LBL(X).Text = "0" & LBL(X).Text : G
 
             ' A single-row, single-page result is centred. ColPos is the right edge of the last
             ' picture plus its 10 px gap.
-            If RX = 1 And NowOnPage = 1 And PageEnd(1) = MaxPics Then
+            If RX = 1 And NowOnPage = 1 And PageStart(2) = 0 Then
                 CenterAdd = Me.Width - ColPos
                 CenterAdd = CenterAdd / 2
                 For X = PageStart(1) To PageEnd(1)
@@ -164,7 +176,7 @@ Padding:        If Len(LBL(X).Text) < 5 Then LBL(X).Text = "0" & LBL(X).Text : G
             ' On a one-page result the text panel sits just under the rows used. Otherwise it goes
             ' below the navigation bar.
             If NowOnPage = 1 Then
-                If PageEnd(1) = MaxPics Then
+                If PageStart(2) = 0 Then
                     If RX = 1 Then Panel3.Top = PB(1).Top + BoxHeight + 30
                     If RX = 2 Then Panel3.Top = PB(1).Top + BoxHeight * 2 + 60
                     If RX = 3 Then Panel3.Top = PB(1).Top + BoxHeight * 3 + 90
@@ -179,7 +191,7 @@ Padding:        If Len(LBL(X).Text) < 5 Then LBL(X).Text = "0" & LBL(X).Text : G
         Catch
         End Try
 
-        If PageEnd(NowOnPage) <> MaxPics Then Button2.Visible = True
+        If PageStart(NowOnPage + 1) > 0 Then Button2.Visible = True
         If NowOnPage > 1 Then Button1.Visible = True
         Cursor.Current = Cursors.Default
         Label2.Visible = False
@@ -353,8 +365,8 @@ Go:     If BookWork(SS) <> Nothing Then
         NowOnPage = NowOnPage + 1
         Button1.Visible = False
         Button2.Visible = False
-        ' Steps back onto the overflow picture so the next page's downloads start with it.
-        NowOnPic = NowOnPic - 1
+        ' The next page's downloads start with its first picture, the last page's overflow one.
+        NowOnPic = PageStart(NowOnPage)
         For X = 1 To 10000
             Me.Controls.Remove(PB(X))
             Me.Controls.Remove(LBL(X))

@@ -164,7 +164,7 @@ Partial Public Class Form1
         GenAll(5) = GenAll(5).Replace("Julia Brandt", "Julia Wexford")
         ' Drops the ", " left after the last name. "A, B, " becomes "A, B".
         GenAll(5) = Mid(GenAll(5), 1, Len(GenAll(5)) - 2)
-        GenAll(3) = Trim(Str(tempint00))
+        GenAll(3) = Trim(Str(MaxItems))
         GenAll(4) = Trim(Str(tempint01))
         ' Incremented only after GenAll(3), GenAll(4) and GenAll(5) are all set.
         ThreadCount = ThreadCount + 1

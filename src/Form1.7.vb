@@ -673,13 +673,13 @@ Partial Public Class Form1
                         Text2 = Nothing
                         Text2 += "Acquired: " + Acq + CR
                         y = 0
-                        ' Zeros before the decimal point become spaces and are then trimmed.
-                        ' Example: "00012.50" becomes "12.50". The field must contain a '.',
-                        ' because the scan has no other stop.
+                        ' Leading zeros become spaces and are then trimmed; the scan stops at the
+                        ' first other character. Example: "00012.50" becomes "12.50" and
+                        ' "10500.00" stays "10500.00".
                         Do
                             y += 1
                             If Mid(Paid, y, 1) = "0" Then Mid(Paid, y, 1) = " "
-                        Loop Until Mid(Paid, y, 1) = "."
+                        Loop Until Mid(Paid, y, 1) <> " "
 
                         Paid = Trim(Paid)
 

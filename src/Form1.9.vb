@@ -23,13 +23,13 @@ Partial Public Class Form1
         ' Comparing a String to Nothing with = in Visual Basic also matches an empty string, so an
         ' empty slot never shows a card.
         If ItemDesc11.Text = Nothing Then Exit Sub
-        ' The swap is stored back into HC(11) and HM(11), not made on copies. Every hover while
-        ' the label reads "Manufacturer" exchanges them again, so the heading alternates between
-        ' the two fields from one hover to the next.
+        ' While the label reads "Manufacturer" the card swaps the two fields. The swap is made on
+        ' copies, so HC(11) and HM(11) keep their values from one hover to the next.
+        Dim CardC As String = HC(11), CardM As String = HM(11)
         If Label1.Text = "Manufacturer" Then
-            LineIn = HC(11)
-            HC(11) = HM(11)
-            HM(11) = LineIn
+            LineIn = CardC
+            CardC = CardM
+            CardM = LineIn
         End If
         ItemDesc11.Visible = False
         RichTextBox11.Visible = True
@@ -38,17 +38,16 @@ Partial Public Class Form1
         ' so each pair must stay before its insert.
         RichTextBox11.SelectionFont = New Drawing.Font("Arial", 10, FontStyle.Bold)
         RichTextBox11.SelectionColor = Color.Red
-        RichTextBox11.SelectedText = HC(11) & CR
+        RichTextBox11.SelectedText = CardC & CR
         ' Len of Nothing is 0, so a missing maker is skipped along with a one-character one.
-        If Len(HM(11)) > 1 Then
-            ' The stripped value is also written back into HM(11). The second length test catches
-            ' a value such as "- ", which passes the first test with two characters but is empty
-            ' after the replace.
-            HM(11) = HM(11).Replace("- ", "")
-            If Len(HM(11)) > 1 Then
+        If Len(CardM) > 1 Then
+            ' The second length test catches a value such as "- ", which passes the first test
+            ' with two characters but is empty after the replace.
+            CardM = CardM.Replace("- ", "")
+            If Len(CardM) > 1 Then
                 RichTextBox11.SelectionFont = New Drawing.Font("Arial", 8, FontStyle.Bold)
                 RichTextBox11.SelectionColor = Color.Blue
-                RichTextBox11.SelectedText = HM(11) & CR
+                RichTextBox11.SelectedText = CardM & CR
             End If
         End If
         RichTextBox11.SelectedText = CR
@@ -89,23 +88,24 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub PictureBox12_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox12.MouseHover
         If ItemDesc12.Text = Nothing Then Exit Sub
+        Dim CardC As String = HC(12), CardM As String = HM(12)
         If Label1.Text = "Manufacturer" Then
-            LineIn = HC(12)
-            HC(12) = HM(12)
-            HM(12) = LineIn
+            LineIn = CardC
+            CardC = CardM
+            CardM = LineIn
         End If
         ItemDesc12.Visible = False
         RichTextBox12.Visible = True
         RichTextBox12.Text = Nothing
         RichTextBox12.SelectionFont = New Drawing.Font("Arial", 10, FontStyle.Bold)
         RichTextBox12.SelectionColor = Color.Red
-        RichTextBox12.SelectedText = HC(12) & CR
-        If Len(HM(12)) > 1 Then
-            HM(12) = HM(12).Replace("- ", "")
-            If Len(HM(12)) > 1 Then
+        RichTextBox12.SelectedText = CardC & CR
+        If Len(CardM) > 1 Then
+            CardM = CardM.Replace("- ", "")
+            If Len(CardM) > 1 Then
                 RichTextBox12.SelectionFont = New Drawing.Font("Arial", 8, FontStyle.Bold)
                 RichTextBox12.SelectionColor = Color.Blue
-                RichTextBox12.SelectedText = HM(12) & CR
+                RichTextBox12.SelectedText = CardM & CR
             End If
         End If
         RichTextBox12.SelectedText = CR
@@ -258,23 +258,24 @@ Partial Public Class Form1
         Dim ItemDesc As RichTextBox = Controls.Find("ItemDesc" & Format(N, "00"), True)(0)
         Dim Card As RichTextBox = Controls.Find("RichTextBox" & N, True)(0)
         If ItemDesc.Text = Nothing Then Exit Sub
+        Dim CardC As String = HC(N), CardM As String = HM(N)
         If Label1.Text = "Manufacturer" Then
-            LineIn = HC(N)
-            HC(N) = HM(N)
-            HM(N) = LineIn
+            LineIn = CardC
+            CardC = CardM
+            CardM = LineIn
         End If
         ItemDesc.Visible = False
         Card.Visible = True
         Card.Text = Nothing
         Card.SelectionFont = New Drawing.Font("Arial", 10, FontStyle.Bold)
         Card.SelectionColor = Color.Red
-        Card.SelectedText = HC(N) & CR
-        If Len(HM(N)) > 1 Then
-            HM(N) = HM(N).Replace("- ", "")
-            If Len(HM(N)) > 1 Then
+        Card.SelectedText = CardC & CR
+        If Len(CardM) > 1 Then
+            CardM = CardM.Replace("- ", "")
+            If Len(CardM) > 1 Then
                 Card.SelectionFont = New Drawing.Font("Arial", 8, FontStyle.Bold)
                 Card.SelectionColor = Color.Blue
-                Card.SelectedText = HM(N) & CR
+                Card.SelectedText = CardM & CR
             End If
         End If
         Card.SelectedText = CR

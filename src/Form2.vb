@@ -432,7 +432,8 @@ Public Class Form2
         X = 0
         ' Leading zeros of the stored eight-character amount are blanked and trimmed, and a
         ' leading dot gets one zero back: "00012.50" gives "12.50" and "00000.75" gives "0.75".
-        ' Running it again on the result leaves it unchanged, which Undo relies on.
+        ' Undo repeats the scan on the result, stopping at the first character that is not a
+        ' zero, so "12.50" and "10.50" are left unchanged.
         Do
             X = X + 1
             If Mid(XPaid(RecNow), X, 1) = "0" Then
@@ -516,7 +517,7 @@ Public Class Form2
             If Mid(XPaid(RecNow), X, 1) = "0" Then
                 Mid(XPaid(RecNow), X, 1) = " "
             End If
-        Loop Until Mid(XPaid(RecNow), X + 1, 1) <> "0"
+        Loop Until Mid(XPaid(RecNow), X, 1) <> " "
         XPaid(RecNow) = Trim(XPaid(RecNow))
         If Mid(XPaid(RecNow), 1, 1) = "." Then
             XPaid(RecNow) = "0" & XPaid(RecNow)
@@ -567,6 +568,7 @@ Public Class Form2
             ComboBox2.Text = "01"
         End If
         RichTextBox1.Text = XNotes(RecNow)
+        RichTextBox1.Text = RichTextBox1.Text.Replace(Chr(9), Chr(10))
         MoveTo.Text = Nothing
     End Sub
 
@@ -610,9 +612,10 @@ Public Class Form2
         If XC = 0 Then
             NameLine = NameLine & ".00"
         End If
-        ' An amount with more than one dot is refused and nothing is written; the box keeps what
-        ' the user typed so it can be corrected.
-        If XC > 1 Then
+        ' An amount with more than one dot, or with more than the five digits before it that the
+        ' eight-character field holds, is refused and nothing is written; the box keeps what the
+        ' user typed so it can be corrected.
+        If XC > 1 Or InStr(NameLine, ".") > 6 Then
             MessageBox.Show("Unable to decipher the amount you paid for this item." & ReturnNow & "This record is NOT SAVED. Please correct the value and try again.")
         Else
             ' After keeping digits and the first dot, "00" is appended. Then the integer part is
@@ -750,6 +753,7 @@ Public Class Form2
             ElseIf RecNow < 12 And XCategory(RecNow + 1) <> Nothing Then
                 ' running next record
                 RecNow = RecNow + 1
+                MoveTo.Text = Nothing
                 DownLow.Text = XCategory(RecNow) & ReturnNow
                 If XManufacturer(RecNow) <> "-" Then
                     DownLow.Text = DownLow.Text & XManufacturer(RecNow) & ReturnNow
@@ -878,6 +882,7 @@ Public Class Form2
                     ComboBox2.Text = "01"
                 End If
                 RichTextBox1.Text = XNotes(RecNow)
+                RichTextBox1.Text = RichTextBox1.Text.Replace(Chr(9), Chr(10))
             End If
         End If
 

@@ -92,7 +92,7 @@ Public Class Form4
             If PassLine(PassLineNum) <> Nothing Then
                 TheDesc = TheDesc & " \line \i " & PassLine(PassLineNum) & " \i0 "
             End If
-        Loop Until PassLineNum > 33
+        Loop Until PassLineNum > 34
 
         TheDesc = TheDesc & "}"
 

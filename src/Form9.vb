@@ -104,16 +104,6 @@ Public Class Form9
             Exit Sub
         End If
 
-        If SavePath <> TextBox1.Text Then
-            If My.Computer.FileSystem.FileExists(TextBox1.Text & "Database.dat") Then
-                MsgBox("WARNING: There is an existing data file at: " & TextBox1.Text & vbCr & "Please rename or delete it before attempting to move the default data path.")
-                Exit Sub
-            Else
-                My.Computer.FileSystem.MoveFile(SavePath & "Database.dat", TextBox1.Text & "Database.dat")
-            End If
-        End If
-
-
         If Len(TextBox8.Text) <> 6 Then
             MsgBox("Invalid Sync ID. Changes have not been saved.")
             Exit Sub
@@ -144,6 +134,17 @@ Public Class Form9
         If Len(SYNCID) <> 6 Then
             MsgBox("Invalid Sync ID. Changes have not been saved.")
             Exit Sub
+        End If
+
+        ' The data file is moved only once every entry has passed, so Config.dat is written with
+        ' the new path whenever the file has moved.
+        If SavePath <> TextBox1.Text Then
+            If My.Computer.FileSystem.FileExists(TextBox1.Text & "Database.dat") Then
+                MsgBox("WARNING: There is an existing data file at: " & TextBox1.Text & vbCr & "Please rename or delete it before attempting to move the default data path.")
+                Exit Sub
+            Else
+                My.Computer.FileSystem.MoveFile(SavePath & "Database.dat", TextBox1.Text & "Database.dat")
+            End If
         End If
 
         Form1.Cfg(1) = TextBox1.Text
@@ -291,6 +292,7 @@ Public Class Form9
                 MsgBox("Local Data has been replaced by back-up from the internet.")
 
             Catch
+                FileClose(1, 200)
                 MsgBox("Error communicating with server. Please try again later.")
             End Try
 

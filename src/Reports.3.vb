@@ -371,6 +371,7 @@ Partial Public Class Reports
                     ' The estimate is the listed price for the item's condition divided by 10,
                     ' times the grade, times CVal. A grade of "0" was turned into "10" above, so
                     ' it yields the full price. For example, price 50, grade 8 and CVal 1 give 40.
+                    j = 0
                     If Cnd = "A" Then j = (Val(ValMISP) / 10) * Val(Val1) * Val(CVal)
                     If Cnd = "B" Then j = (Val(ValMIP) / 10) * Val(Val1) * Val(CVal)
                     If Cnd = "C" Then j = (Val(ValLWP) / 10) * Val(Val1) * Val(CVal)
@@ -487,8 +488,8 @@ Partial Public Class Reports
                     If Checked_Paid.Checked = True Then
                         Print(1, "</td><td width=10% align=right valign=bottom>")
                         Print(1, "<span class=" & Q & "inv" & Q & ">Paid: " & CSign & Pai)
-                        CatPL += CDbl(Pai) 'total here!
-                        SubPL += CDbl(Pai)
+                        CatPL += Val(Pai) 'total here!
+                        SubPL += Val(Pai)
                         Print(1, "</span></td>")
                     End If
 
@@ -583,8 +584,9 @@ Partial Public Class Reports
             Form3.Visible = True
 
         Catch ex As Exception
-            ' Any error while building the report resets these two controls, then execution falls
-            ' through to the cleanup below.
+            ' Any error while building the report closes its file and resets these two controls,
+            ' then execution falls through to the cleanup below.
+            FileClose(1)
             Report_Style.Text = ""
             CollectionChoice2.Text = "Collection"
         End Try

@@ -15,7 +15,7 @@ Partial Public Class Reports
     Public S As String = Form1.S
     Public CSign As String
     ''' <summary>
-    ''' Edit and SearchText are used from index 1, and both must hold at least 150000 entries for
+    ''' Edit and SearchText are used from index 1, and both must hold at least 150001 entries for
     ''' the clears to succeed. They and CollChoice are Form1's.
     ''' </summary>
     Public Edit() As Object = Form1.Edit
@@ -113,6 +113,7 @@ Partial Public Class Reports
                 Loop Until Len(SearchText(t + 1)) < 1
             End If
         Catch ex As Exception
+            FileClose(1)
         End Try
     End Sub
 

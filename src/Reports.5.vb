@@ -186,6 +186,7 @@ Partial Public Class Reports
             If CheckBox17.Checked Then Print(1, S & Notes)
             If CheckBox18.Checked Then Print(1, S & Mid(Form1.Collection(X), 3, 2) & "/" & Mid(Form1.Collection(X), 5, 2) & "/" & Mid(Form1.Collection(X), 7, 4))
 
+            Temp = ""
             If Mid(Form1.Collection(X), 17, 1) = "A" Then Temp = "MISP"
             If Mid(Form1.Collection(X), 17, 1) = "B" Then Temp = "MIP"
             If Mid(Form1.Collection(X), 17, 1) = "C" Then Temp = "LWP"

@@ -241,6 +241,7 @@ Partial Public Class Reports
                 CollectionChoice2.Text = "Collection"
             End If
         Catch ex As Exception
+            FileClose(1)
         End Try
     End Sub
 

@@ -36,6 +36,14 @@ Public Class BrowseTests
                                Return {main.Label1.Text, main.Label1.Left.ToString(), main.XName(1)}
                            End Function)
         Assert.Equal({"Manufacturer", "2", "Captain Nova^^^"}, swapped)
+        ' Each hover's card still heads with the category.
+        Dim headings = OnUi(Function()
+                                For Each slot In {main.PictureBox1, main.PictureBox11, main.PictureBox12, main.PictureBox1, main.PictureBox11, main.PictureBox12}
+                                    Raise(slot, "OnMouseHover")
+                                Next
+                                Return {main.RichTextBox1, main.RichTextBox11, main.RichTextBox12}.Select(Function(card) card.Text.Split(CChar(vbCr))(0)).ToArray()
+                            End Function)
+        Assert.Equal({"Action Figures", "Action Figures", "Action Figures"}, headings)
         Assert.Equal({"Category", "30"}, OnUi(Function()
                                                   main.WorkBox.Text = ""
                                                   main.WorkBox.Text = "Catalog"
@@ -113,7 +121,7 @@ Public Class BrowseTests
 
     <Fact>
     Public Sub EditModeColoursATickedTile()
-        Dim main = Start("0001312010000001A000000.00||" & ChrW(200), "0103022024000029A900012.50|boxed|")
+        Dim main = Start("0001312010000001A000000.00||" & ChrW(200), "0103022024000029A910500.00|boxed|")
         Dim colour = OnUi(Function()
                               main.WorkBox.Text = "Collection"
                               Browse(main, "Action Figures", "Acme Toys", "Series One")
@@ -122,5 +130,6 @@ Public Class BrowseTests
                               Return main.CheckBox1.BackColor
                           End Function)
         Assert.Equal(Drawing.Color.Green, colour)
+        Assert.Contains("Paid: $10500.00", main.TTPass(1))
     End Sub
 End Class

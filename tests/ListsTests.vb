@@ -44,15 +44,25 @@ Public Class ListsTests
 
     <Fact>
     Public Sub AnEditedItemMovesToSparesAndADeletedOneGoes()
-        Dim main = Start("0001312010000001A000000.00||" & ChrW(200), "0103022024000029A900012.50|boxed|", "0103022024000010A900003.00||", "0103022024000006A900001.00||")
-        OnUi(Sub()
-                 main.WorkBox.Text = "Collection"
-                 Browse(main, "Action Figures", "Acme Toys", "Series One")
-                 Act(main, "Edit Items", main.CheckBox2)
-                 Screens.Form2.MoveTo.SelectedIndex = 2
-                 SaveDetails("14", "moved")
-             End Sub)
-        Assert.Equal({"0203022024000029A900014.00|moved|", "0103022024000010A900003.00||", "0103022024000006A900001.00||"}, Records())
+        Dim main = Start("0001312010000001A000000.00||" & ChrW(200), "0103022024000029A900012.50|boxed|", "0103022024000010A900010.50|one" & vbTab & "two|", "0103022024000006A900001.00||")
+        ' The next item comes with its own list, amount and notes, and Undo brings them back.
+        Dim second = OnUi(Function()
+                              main.WorkBox.Text = "Collection"
+                              Browse(main, "Action Figures", "Acme Toys", "Series One")
+                              Act(main, "Edit Items", main.CheckBox2, main.CheckBox3)
+                              Screens.Form2.MoveTo.SelectedIndex = 2
+                              SaveDetails("14", "moved")
+                              Dim details = Screens.Form2
+                              Dim shown = {details.MoveTo.Text, details.TextBox2.Text, details.RichTextBox1.Text}
+                              details.TextBox2.Text = "0"
+                              Click(details.Button3)
+                              Return shown.Concat({details.TextBox2.Text, details.RichTextBox1.Text}).ToArray()
+                          End Function)
+        Assert.Equal({"", "10.50", "one" & vbLf & "two", "10.50", "one" & vbLf & "two"}, second)
+        OnUi(Sub() SaveDetails("123456", "kept"))
+        Assert.StartsWith("Unable to decipher the amount you paid", Messages.Last())
+        OnUi(Sub() SaveDetails("10.50", "kept"))
+        Assert.Equal({"0203022024000029A900014.00|moved|", "0103022024000010A900010.50|kept|", "0103022024000006A900001.00||"}, Records())
         OnUi(Sub()
                  main.WorkBox.Text = "Collection"
                  Browse(main, "Action Figures", "Acme Toys", "Series One")

@@ -34,6 +34,18 @@ Public Class ReportsTests
         Next
         Assert.DoesNotContain("Moon Buggy", report)
         Assert.True(OnUi(Function() Screens.Form3.Visible))
+        ' A locale with a decimal comma gives the same total.
+        File.Delete(Folder & "Report.html")
+        OnUi(Sub()
+                 Screens.Form3.Close()
+                 screen.CollectionChoice2.SelectedIndex = -1
+                 Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                 screen.CollectionChoice2.Text = "Collection"
+                 Click(screen.Button2)
+                 Threading.Thread.CurrentThread.CurrentCulture = culture
+             End Sub)
+        Assert.Contains("<u>Amount Paid</u>: $ 10515.50", File.ReadAllText(Folder & "Report.html"))
     End Sub
 
     <Fact>

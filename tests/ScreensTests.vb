@@ -31,6 +31,28 @@ Public Class ScreensTests
         Assert.Equal({"sam@example.com", "2", "0.85"}, config.Skip(1).Take(3))
         Assert.Equal("1", config(12))
         Assert.True(OnUi(Function() main.Visible))
+        ' A new data folder with a bad Sync ID saves nothing and leaves the data file in place; a
+        ' good one moves it, and About opens on a folder that has no Generate.idx.
+        Dim moved = Folder & "moved/"
+        If Directory.Exists(moved) Then Directory.Delete(moved, True)
+        Directory.CreateDirectory(moved)
+        OnUi(Sub()
+                 main.Button13.PerformClick()
+                 Screens.Form9.TextBox1.Text = Folder & "moved"
+                 Screens.Form9.TextBox8.Text = "BAD"
+                 Screens.Form9.Button2.PerformClick()
+             End Sub)
+        Assert.Equal("Invalid Sync ID. Changes have not been saved.", Messages.Last())
+        Assert.True(File.Exists(Folder & "Database.dat"))
+        OnUi(Sub()
+                 Screens.Form9.TextBox8.Text = UCase(main.Cfg(22))
+                 Screens.Form9.Button2.PerformClick()
+                 Screens.About.Close()
+                 main.Button18.PerformClick()
+             End Sub)
+        Assert.True(File.Exists(moved & "Database.dat"))
+        Assert.True(OnUi(Function() Screens.About.Visible))
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("Generate.idx"))
     End Sub
 
     <Fact>
@@ -89,7 +111,7 @@ Public Class ScreensTests
                               main.Button18.PerformClick()
                               Return {Screens.About.CountCats.Text, Screens.About.CountMfgs.Text, Screens.About.CountTotl.Text, Screens.About.RegName.Text}
                           End Function)
-        Assert.Equal({"3", "4", "33", "[Evaluation Copy]"}, counts)
+        Assert.Equal({"3", "4", "32", "[Evaluation Copy]"}, counts)
     End Sub
 
     <Fact>
@@ -102,6 +124,36 @@ Public Class ScreensTests
         Dim book = File.ReadAllText(Folder & "BookText.html")
         Assert.Contains("Star Cruiser", book)
         Assert.DoesNotContain("Captain Nova", book)
+    End Sub
+
+    <Fact>
+    Public Sub TheBookViewLaysOutPagesOfPicturesThatKeepTheirPlaces()
+        Dim main = Start()
+        Dim screen = OnUi(Function()
+                              main.Book_Button.PerformClick()
+                              Return Screens.Book
+                          End Function)
+        ' The image server can't be reached: every picture takes its placeholder. All 21 fit
+        ' three rows of one page, and a resize lays them out in the same places.
+        Dim placed = OnUi(Function()
+                              screen.ComboCat.SelectedIndex = 0
+                              Dim before = screen.PB(1).Left
+                              screen.MakeScreen()
+                              Return {screen.Controls.Contains(screen.PB(21)), screen.PB(21).Top > screen.PB(1).Top, screen.PB(1).Left = before, screen.Button2.Visible}
+                          End Function)
+        Assert.Equal({True, True, True, False}, placed)
+        ' Two to a row, six to a page: forward, back, then forward twice to a new third page.
+        Dim third = OnUi(Function()
+                             screen.Width = 500
+                             screen.ComboCat.SelectedIndex = 1
+                             screen.ComboCat.SelectedIndex = 0
+                             screen.Button2.PerformClick()
+                             screen.Button1.PerformClick()
+                             screen.Button2.PerformClick()
+                             screen.Button2.PerformClick()
+                             Return {screen.PageStart(3), screen.PB(13).Top, screen.PB(13).Left, screen.PB(7).Top}
+                         End Function)
+        Assert.Equal({13, 35, 10, 35}, third)
     End Sub
 
     <Fact>

@@ -34,7 +34,7 @@ Public Class StartupTests
         Assert.Equal("Acme Toys", main.MfgNames(2))
         Assert.Equal(32, main.MaxItems)
         Assert.StartsWith("000010000200002|Captain Nova^^^|", main.Items(1))
-        Assert.Equal({"3", "4", "33"}, File.ReadAllLines(Folder & "Generate.idx").Take(3))
+        Assert.Equal({"3", "4", "32"}, File.ReadAllLines(Folder & "Generate.idx").Take(3))
         Assert.Equal({"Catalog", "", "Collection", "Spares", "Wanted"}, OnUi(Function() main.WorkBox.Items.Cast(Of String).ToArray()))
         Assert.Equal({"Collection", "Spares", "Wanted"}, File.ReadAllLines(Folder & "Collection.dat"))
         Assert.StartsWith("000131201000000", File.ReadAllLines(Folder & "Database.dat")(0))
