@@ -66,6 +66,7 @@ Public Class Form2
         End If
         If RecNow < 12 And XCategory(RecNow + 1) <> Nothing Then
             RecNow = RecNow + 1
+            MoveTo.Text = Nothing
             DownLow.Text = XCategory(RecNow) & ReturnNow
             If XManufacturer(RecNow) <> "-" Then
                 DownLow.Text = DownLow.Text & XManufacturer(RecNow) & ReturnNow
@@ -194,6 +195,7 @@ Public Class Form2
                 ComboBox2.Text = "01"
             End If
             RichTextBox1.Text = XNotes(RecNow)
+            RichTextBox1.Text = RichTextBox1.Text.Replace(Chr(9), Chr(10))
         End If
         LineIn = DownLow.Text
         DownLow.Text = LineIn.Replace("^", "")
