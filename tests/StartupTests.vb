@@ -7,7 +7,9 @@ Public Class StartupTests
         Directory.CreateDirectory(names)
         File.WriteAllText(names & "Master_Cat.idx", "Figures" & vbLf & "Cards" & vbLf & "ZZ Version" & vbLf)
         File.WriteAllText(names & "Master_Mfg.idx", "Various" & vbLf & "Acme" & vbLf)
-        Dim main As New Form1 With {.Path = names}
+        ' The form is made on the program's UI thread, as every other: a form made first on a
+        ' test's thread would leave the later pictures' loads without a thread to finish them.
+        Dim main = OnUi(Function() New Form1 With {.Path = names})
         main.Thread001()
         main.Thread002()
         Assert.Equal({"Figures", "Cards", "ZZ Version", Nothing}, main.CatNames.Skip(1).Take(4))
