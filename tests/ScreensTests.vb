@@ -115,24 +115,16 @@ Public Class ScreensTests
     End Sub
 
     <Fact>
-    Public Sub TheBookViewWritesTheChosenCategorysItems()
-        Dim main = Start()
-        OnUi(Sub()
-                 main.Book_Button.PerformClick()
-                 Screens.Book.ComboCat.SelectedIndex = 1
-             End Sub)
-        Dim book = File.ReadAllText(Folder & "BookText.html")
-        Assert.Contains("Star Cruiser", book)
-        Assert.DoesNotContain("Captain Nova", book)
-    End Sub
-
-    <Fact>
-    Public Sub TheBookViewLaysOutPagesOfPicturesThatKeepTheirPlaces()
+    Public Sub TheBookViewWritesTheChosenCategorysItemsAndLaysOutTheirPictures()
         Dim main = Start()
         Dim screen = OnUi(Function()
                               main.Book_Button.PerformClick()
+                              Screens.Book.ComboCat.SelectedIndex = 1
                               Return Screens.Book
                           End Function)
+        Dim book = File.ReadAllText(Folder & "BookText.html")
+        Assert.Contains("Star Cruiser", book)
+        Assert.DoesNotContain("Captain Nova", book)
         ' The image server can't be reached: every picture takes its placeholder. All 21 fit
         ' three rows of one page, and a resize lays them out in the same places.
         Dim placed = OnUi(Function()
