@@ -29,9 +29,9 @@ Partial Public Class Reports
             Form1.SearchOff.PerformClick()
         End If
         Button2.Enabled = True
-        ' Any failure below is swallowed by the empty Catch. That includes an unreadable file, a
-        ' collection missing from CollChoice, or an array too short. CatSel may then be left
-        ' partly filled with Button2 still enabled.
+        ' Any failure below is swallowed by the Catch, which only closes file 1. That includes an
+        ' unreadable file, a collection missing from CollChoice, or an array too short. CatSel may
+        ' then be left partly filled with Button2 still enabled.
         Try
             If Report_Style.Text = "" Then Report_Style.Text = "Default"
             CatSel.Items.Clear()
