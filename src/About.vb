@@ -1,7 +1,7 @@
 Public Class About
     Public Path As String
 
-    Private Sub Label47_Click(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub About_Load(sender As Object, e As EventArgs) Handles Me.Load
         Path = Form1.Cfg(1)
         ' A configured path inside a \bin\ folder is replaced by the fixed collection folder.
         If InStr(Path, "\bin\") > 0 Then Path = "C:\Collection\"

@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' selection, and the other values are checklist, contribute, delete, add and edit. Check box N
     ''' always pairs with RecNoN and PictureBoxN.
     ''' </summary>
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim iz, jz, kz As Long
         Dim CollCount(12) As String
         Dim Col01, Col02, Col03, Col04 As Integer

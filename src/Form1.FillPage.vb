@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' number in PageBox. When WorkBox says "Catalog", items come straight from the catalog.
     ''' Otherwise each Work record also leads through Mirror into Collection for purchase details.
     ''' </summary>
-    Private Sub Refresh_CheckedChanged(sender As Object, e As EventArgs) Handles Fresh.CheckedChanged
+    Private Sub Fresh_CheckedChanged(sender As Object, e As EventArgs) Handles Fresh.CheckedChanged
 
 
         If Fresh.Checked = True Then

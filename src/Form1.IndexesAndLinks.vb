@@ -14,7 +14,7 @@ Partial Public Class Form1
     ''' Loads the item index into Items from index 1. It builds the sorted, de-duplicated name list
     ''' from fields 18 and 19 into GenAll(5), and the dash-based total from field 22 into GenAll(4).
     ''' </summary>
-    Public Sub Thread003()
+    Public Sub LoadItems()
         Dim tempint00, tempint01, tempint03, tempint04 As Int32
         Dim tempstring00, tempstring04 As String
         Dim tempstring05 As String
@@ -174,7 +174,7 @@ Partial Public Class Form1
     ''' Loads the category names into CatNames from index 1, keeping the "ZZ Version" end marker,
     ''' and puts their count, less that marker, into GenAll(1).
     ''' </summary>
-    Public Sub Thread001()
+    Public Sub LoadCategoryNames()
         Dim tempint00 As Int32
         tempint00 = 0
         CatNames(tempint00) = Nothing
@@ -190,7 +190,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Loads the manufacturer names into MfgNames from index 1 and puts their count into GenAll(2).
     ''' </summary>
-    Public Sub Thread002()
+    Public Sub LoadManufacturerNames()
         Dim tempint00 As Int32
         tempint00 = 0
         MfgNames(tempint00) = Nothing
@@ -206,7 +206,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Splits the newest catalog record, the one with the latest add date in field 21, into PC.
     ''' </summary>
-    Private Sub DevID()
+    Private Sub FindNewestItem()
         Dim tempint00 As Int64
         Dim Newest() As String = Items(1).Split("|"c)
         For tempint00 = 2 To MaxItems
@@ -220,7 +220,7 @@ Partial Public Class Form1
     ''' Loads the review index into RVL from index 1. It stops at end of text or at the first empty
     ''' line, and the last slot written holds that Nothing.
     ''' </summary>
-    Private Sub Thread004()
+    Private Sub LoadReviews()
         Dim tempint00 As Int32
         Dim tempstring00 As String
         tempint00 = 0
@@ -305,124 +305,124 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This handler is wired to UPC201, and UPC201_Click below is wired to UPC01. Handler names and
-    ''' controls are crossed between the two barcode sites.
+    ''' The UPC2nn boxes look the code up on Barcode Spider, and the UPCnn boxes below on Barcode
+    ''' Lookup.
     ''' </summary>
-    Private Sub UPC01_Click(sender As Object, e As EventArgs) Handles UPC201.Click
+    Private Sub UPC201_Click(sender As Object, e As EventArgs) Handles UPC201.Click
         ' Spaces are removed in place, so XUPC keeps the cleaned code for every later click.
         XUPC(1) = XUPC(1).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(1))
     End Sub
-    Private Sub UPC02_Click(sender As Object, e As EventArgs) Handles UPC202.Click
+    Private Sub UPC202_Click(sender As Object, e As EventArgs) Handles UPC202.Click
         XUPC(2) = XUPC(2).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(2))
     End Sub
 
-    Private Sub UPC03_Click(sender As Object, e As EventArgs) Handles UPC203.Click
+    Private Sub UPC203_Click(sender As Object, e As EventArgs) Handles UPC203.Click
         XUPC(3) = XUPC(3).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(3))
     End Sub
 
-    Private Sub UPC04_Click(sender As Object, e As EventArgs) Handles UPC204.Click
+    Private Sub UPC204_Click(sender As Object, e As EventArgs) Handles UPC204.Click
         XUPC(4) = XUPC(4).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(4))
     End Sub
 
-    Private Sub UPC05_Click(sender As Object, e As EventArgs) Handles UPC205.Click
+    Private Sub UPC205_Click(sender As Object, e As EventArgs) Handles UPC205.Click
         XUPC(5) = XUPC(5).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(5))
     End Sub
 
-    Private Sub UPC06_Click(sender As Object, e As EventArgs) Handles UPC206.Click
+    Private Sub UPC206_Click(sender As Object, e As EventArgs) Handles UPC206.Click
         XUPC(6) = XUPC(6).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(6))
     End Sub
 
-    Private Sub UPC07_Click(sender As Object, e As EventArgs) Handles UPC207.Click
+    Private Sub UPC207_Click(sender As Object, e As EventArgs) Handles UPC207.Click
         XUPC(7) = XUPC(7).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(7))
     End Sub
 
-    Private Sub UPC08_Click(sender As Object, e As EventArgs) Handles UPC208.Click
+    Private Sub UPC208_Click(sender As Object, e As EventArgs) Handles UPC208.Click
         XUPC(8) = XUPC(8).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(8))
     End Sub
 
-    Private Sub UPC09_Click(sender As Object, e As EventArgs) Handles UPC209.Click
+    Private Sub UPC209_Click(sender As Object, e As EventArgs) Handles UPC209.Click
         XUPC(9) = XUPC(9).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(9))
     End Sub
 
-    Private Sub UPC10_Click(sender As Object, e As EventArgs) Handles UPC210.Click
+    Private Sub UPC210_Click(sender As Object, e As EventArgs) Handles UPC210.Click
         XUPC(10) = XUPC(10).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(10))
     End Sub
 
-    Private Sub UPC11_Click(sender As Object, e As EventArgs) Handles UPC211.Click
+    Private Sub UPC211_Click(sender As Object, e As EventArgs) Handles UPC211.Click
         XUPC(11) = XUPC(11).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(11))
     End Sub
 
-    Private Sub UPC12_Click(sender As Object, e As EventArgs) Handles UPC212.Click
+    Private Sub UPC212_Click(sender As Object, e As EventArgs) Handles UPC212.Click
         XUPC(12) = XUPC(12).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.barcodespider.com/" & XUPC(12))
     End Sub
 
-    Private Sub UPC201_Click(sender As Object, e As EventArgs) Handles UPC01.Click
+    Private Sub UPC01_Click(sender As Object, e As EventArgs) Handles UPC01.Click
         XUPC(1) = XUPC(1).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(1))
     End Sub
-    Private Sub UPC202_Click(sender As Object, e As EventArgs) Handles UPC02.Click
+    Private Sub UPC02_Click(sender As Object, e As EventArgs) Handles UPC02.Click
         XUPC(2) = XUPC(2).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(2))
     End Sub
 
-    Private Sub UPC203_Click(sender As Object, e As EventArgs) Handles UPC03.Click
+    Private Sub UPC03_Click(sender As Object, e As EventArgs) Handles UPC03.Click
         XUPC(3) = XUPC(3).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(3))
     End Sub
 
-    Private Sub UPC204_Click(sender As Object, e As EventArgs) Handles UPC04.Click
+    Private Sub UPC04_Click(sender As Object, e As EventArgs) Handles UPC04.Click
         XUPC(4) = XUPC(4).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(4))
     End Sub
 
-    Private Sub UPC205_Click(sender As Object, e As EventArgs) Handles UPC05.Click
+    Private Sub UPC05_Click(sender As Object, e As EventArgs) Handles UPC05.Click
         XUPC(5) = XUPC(5).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(5))
     End Sub
 
-    Private Sub UPC206_Click(sender As Object, e As EventArgs) Handles UPC06.Click
+    Private Sub UPC06_Click(sender As Object, e As EventArgs) Handles UPC06.Click
         XUPC(6) = XUPC(6).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(6))
     End Sub
 
-    Private Sub UPC207_Click(sender As Object, e As EventArgs) Handles UPC07.Click
+    Private Sub UPC07_Click(sender As Object, e As EventArgs) Handles UPC07.Click
         XUPC(7) = XUPC(7).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(7))
     End Sub
 
-    Private Sub UPC208_Click(sender As Object, e As EventArgs) Handles UPC08.Click
+    Private Sub UPC08_Click(sender As Object, e As EventArgs) Handles UPC08.Click
         XUPC(8) = XUPC(8).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(8))
     End Sub
 
-    Private Sub UPC209_Click(sender As Object, e As EventArgs) Handles UPC09.Click
+    Private Sub UPC09_Click(sender As Object, e As EventArgs) Handles UPC09.Click
         XUPC(9) = XUPC(9).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(9))
     End Sub
 
-    Private Sub UPC210_Click(sender As Object, e As EventArgs) Handles UPC10.Click
+    Private Sub UPC10_Click(sender As Object, e As EventArgs) Handles UPC10.Click
         XUPC(10) = XUPC(10).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(10))
     End Sub
 
-    Private Sub UPC211_Click(sender As Object, e As EventArgs) Handles UPC11.Click
+    Private Sub UPC11_Click(sender As Object, e As EventArgs) Handles UPC11.Click
         XUPC(11) = XUPC(11).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(11))
     End Sub
 
-    Private Sub UPC212_Click(sender As Object, e As EventArgs) Handles UPC12.Click
+    Private Sub UPC12_Click(sender As Object, e As EventArgs) Handles UPC12.Click
         XUPC(12) = XUPC(12).Replace(" ", "")
         System.Diagnostics.Process.Start("http://www.BarcodeLookup.com/" & XUPC(12))
     End Sub

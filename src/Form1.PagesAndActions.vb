@@ -4,7 +4,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinusOne.Click
+    Private Sub MinusOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinusOne.Click
 
         ' Val yields 0 for non-numeric text, and there is no lower bound, so "0" becomes "-1".
         ' Trim removes the leading space Str adds to non-negative numbers, for example "3" gives
@@ -14,7 +14,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlusOne.Click
+    Private Sub PlusOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlusOne.Click
 
         ' As with MinusOne, non-numeric text counts as 0, so the result is "1".
         Dim One As Long = Val(PageBox.Text) + 1
@@ -22,7 +22,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         RecNo1.Visible = True
         RecNo2.Visible = True
@@ -44,7 +44,7 @@ Partial Public Class Form1
     ''' Database.dat into Collection and then puts back the five selections saved above. Blanking
     ''' WorkBox first can clear the dependent lists.
     ''' </summary>
-    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.VisibleChanged
+    Private Sub Label4_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.VisibleChanged
         Dim Temp1, Temp2, Temp3, Temp4, Temp5, Temp6 As String
         Temp1 = Category.Text
         Temp2 = Manufacturer.Text

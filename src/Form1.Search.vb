@@ -23,7 +23,7 @@ Partial Public Class Form1
 
         Dim NewSearch, dx2, dx3 As String
         Dim m, n As Long
-        Dim LOS, WhereY, j, i, CatX, MfgX, GrpX, isA, ASINX As Integer
+        Dim WordFound, WhereY, j, i, CatX, MfgX, GrpX, isA, ASINX As Integer
         If Searchbox.Text = "search" Then Exit Sub
         SearchOn.Visible = False
         Panel3.Visible = False
@@ -97,7 +97,7 @@ Partial Public Class Form1
 
         FileOpen(95, Path & "Searchbox.idx", OpenMode.Output)
         For i = 1 To MaxIt
-            LOS = 0
+            WordFound = 0
             ' The bar steps by 10 every 10000 items and stops at 100.
             If (i / 10000) = Int(i / 10000) Then If ProgressBar1.Value < 100 Then ProgressBar1.Increment(10) : ProgressBar1.Refresh() : Application.DoEvents()
             If Items(i) = Nothing Then Continue For
@@ -119,14 +119,14 @@ Partial Public Class Form1
             ' The loop stops at the first word found nowhere.
             Do
                 wordCount = wordCount + 1
-                LOS = 0
-                If InStr(LineIn, LCase(words(wordCount))) > 0 Then LOS = 1
-                If LOS = 0 AndAlso InStr(LCase(GrpNames(GrpX)), LCase(words(wordCount))) > 0 Then LOS = 1
-                If LOS = 0 AndAlso InStr(LCase(MfgNames(MfgX)), LCase(words(wordCount))) > 0 Then LOS = 1
-                If LOS = 0 AndAlso InStr(LCase(CatNames(CatX)), LCase(words(wordCount))) > 0 Then LOS = 1
-            Loop Until LOS = 0 Or wordCount = numWords - 1 'List contains all words in searchbox
+                WordFound = 0
+                If InStr(LineIn, LCase(words(wordCount))) > 0 Then WordFound = 1
+                If WordFound = 0 AndAlso InStr(LCase(GrpNames(GrpX)), LCase(words(wordCount))) > 0 Then WordFound = 1
+                If WordFound = 0 AndAlso InStr(LCase(MfgNames(MfgX)), LCase(words(wordCount))) > 0 Then WordFound = 1
+                If WordFound = 0 AndAlso InStr(LCase(CatNames(CatX)), LCase(words(wordCount))) > 0 Then WordFound = 1
+            Loop Until WordFound = 0 Or wordCount = numWords - 1 'List contains all words in searchbox
             ' Matches are stored in Work from index 1, and n counts them.
-            If LOS = 1 Then PrintLine(95, (Items(i))) : n = n + 1 : Work(n) = Items(i)
+            If WordFound = 1 Then PrintLine(95, (Items(i))) : n = n + 1 : Work(n) = Items(i)
 
 ' In "." mode, rows whose ASIN is shorter than 5 characters are kept. RVL gives the row of Items
 ' that is written out.

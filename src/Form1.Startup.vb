@@ -4,7 +4,7 @@ Imports System.Threading
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub lblstartlbl_Click(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Dim Today As Long
         Dim X As String
@@ -103,8 +103,8 @@ Partial Public Class Form1
         Dim CaCall As String
         Dim Status As Integer
         Dim Year, Month, Day As Integer
-        Dim ConfigDate, ConfigDate2 As String
-        Dim Iam, Iam2 As String
+        Dim BackupSize, FileSize As String
+        Dim BackupTime, FileTime As String
         Dim TempR As String
         KeyTest(1) = "A48L9H2EX1"
         KeyTest(2) = "1WGJ7FL6CM"
@@ -228,7 +228,7 @@ Partial Public Class Form1
         Key_Store()
         RID = PassKey
         PassKey = ""
-        Temp = Rocket & "\"
+        Temp = TempFolder & "\"
         If My.Computer.FileSystem.DirectoryExists(Temp & "recovery") = False Then My.Computer.FileSystem.CreateDirectory(Temp & "recovery")
         Temp = Temp & "recovery\"
         If My.Computer.FileSystem.FileExists(Path & "Config.dat") Then
@@ -658,11 +658,11 @@ Partial Public Class Form1
 
         Category.Items.Clear()
         Dim t2 As Thread = _
-            New Thread(AddressOf Thread001)
+            New Thread(AddressOf LoadCategoryNames)
         t2.Start()
         Manufacturer.Items.Clear()
         Dim t1 As Thread = _
-            New Thread(AddressOf Thread002)
+            New Thread(AddressOf LoadManufacturerNames)
         t1.Start()
         FileOpen(200, Path & "RunLog.txt", OpenMode.Append)
         PrintLine(200, Now & ": Loading Group Names")
@@ -702,11 +702,11 @@ Partial Public Class Form1
         Loop Until CMG(X1) = Nothing
 
         Dim t4 As Thread = _
-        New Thread(AddressOf Thread004)
+        New Thread(AddressOf LoadReviews)
         t4.Start()
         Bar = 1400
         Dim t3 As Thread = _
-            New Thread(AddressOf Thread003)
+            New Thread(AddressOf LoadItems)
         t3.Start()
         FileOpen(200, Path & "RunLog.txt", OpenMode.Append)
         PrintLine(200, Now & ": Cleaning up lost files")
@@ -762,7 +762,7 @@ Partial Public Class Form1
         End If
         Cfg(9) = DistVer
         Cfg(10) = Mid(Items(MaxItems), 17, 5)
-        DevID()
+        FindNewestItem()
         If Not Mid(PC(21), 3, 2) & "/" & Mid(PC(21), 5, 2) & "/20" & Mid(PC(21), 1, 2) = Cfg(8) Then
             Cfg(8) = Mid(PC(21), 3, 2) & "/" & Mid(PC(21), 5, 2) & "/20" & Mid(PC(21), 1, 2)
         End If
@@ -962,13 +962,13 @@ Partial Public Class Form1
             PrintLine(1, "Default")
             FileClose(1)
         End If
-        Dim Size1 As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Path & "Backup\1303150759.bak")
-        ConfigDate = Size1.Length
-        Iam = Size1.LastWriteTime
-        Dim Size2 As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Datapath & "Database.dat")
-        ConfigDate2 = Size2.Length
-        Iam2 = Size2.LastWriteTime
-        If Not ConfigDate = ConfigDate2 Or Not Iam = Iam2 Then
+        Dim DataBackupInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Path & "Backup\1303150759.bak")
+        BackupSize = DataBackupInfo.Length
+        BackupTime = DataBackupInfo.LastWriteTime
+        Dim DataFileInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Datapath & "Database.dat")
+        FileSize = DataFileInfo.Length
+        FileTime = DataFileInfo.LastWriteTime
+        If Not BackupSize = FileSize Or Not BackupTime = FileTime Then
             FileOpen(200, Path & "RunLog.txt", OpenMode.Append)
             PrintLine(200, Now & ": Initializing")
             FileClose(200)
@@ -991,16 +991,16 @@ Partial Public Class Form1
             PrintLine(1, "Default")
             FileClose(1)
         End If
-        Dim Size5 As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Path & "Backup\Config\1303150759.bak")
-        ConfigDate = Size5.Length
-        Iam = Size5.LastWriteTime
-        Dim Size6 As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Path & "Config.dat")
-        ConfigDate2 = Size6.Length
-        Iam2 = Size6.LastWriteTime
+        Dim ConfigBackupInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Path & "Backup\Config\1303150759.bak")
+        BackupSize = ConfigBackupInfo.Length
+        BackupTime = ConfigBackupInfo.LastWriteTime
+        Dim ConfigFileInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Path & "Config.dat")
+        FileSize = ConfigFileInfo.Length
+        FileTime = ConfigFileInfo.LastWriteTime
         FileOpen(200, Path & "RunLog.txt", OpenMode.Append)
         PrintLine(200, Now & ": Backing up config...")
         FileClose(200)
-        If Not ConfigDate = ConfigDate2 Or Not Iam = Iam2 Then
+        If Not BackupSize = FileSize Or Not BackupTime = FileTime Then
             My.Computer.FileSystem.DeleteFile(Path & "Backup\Config\1303150759.bak")
             Try
                 My.Computer.FileSystem.CopyFile(Path & "Config.dat", Path & "Backup\Config\1303150759.bak")

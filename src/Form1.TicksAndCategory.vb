@@ -386,7 +386,7 @@ Partial Public Class Form1
         GC.Collect()
         Dim I, J, Z As Long
         Dim Temp1 As String
-        Dim KountMe As Long = 0
+        Dim MfgAdded As Long = 0
         Dim B As String
         Dim TempMf As Long
         TempMf = 0
@@ -403,7 +403,7 @@ Partial Public Class Form1
             PlusOne.Visible = False
             MinusOne.Visible = False
             If Search = 1 Then ' all data- find Mf in this cat
-                KountMe = 0
+                MfgAdded = 0
                 B = Nothing
                 ' The last five characters of an entry hold its key, because each entry is a name,
                 ' 500 spaces, then "0000" and the number. For number 12 the tail is "000012", so
@@ -420,7 +420,7 @@ Partial Public Class Form1
                             ' B already has five characters, so these entries carry no "0000"
                             ' prefix and the last five characters still give the key.
                             Manufacturer.Items.Add(MfgNames(Val(B)) & Space(500) & B)
-                            KountMe = KountMe + 1
+                            MfgAdded = MfgAdded + 1
                         End If
                     End If
                 Next I
@@ -435,9 +435,9 @@ Partial Public Class Form1
                         End If
                     Next
                 Next
-                ' KountMe counts runs added before duplicates were removed, so a manufacturer
+                ' MfgAdded counts runs added before duplicates were removed, so a manufacturer
                 ' whose items fall into two separate runs is not selected here.
-                If KountMe = 1 Then Manufacturer.Text = MfgNames(Val(B)) & Space(500) & B
+                If MfgAdded = 1 Then Manufacturer.Text = MfgNames(Val(B)) & Space(500) & B
             End If
 
             If Magic.Checked = True Then 'working items so select after last filled page
@@ -498,7 +498,7 @@ Partial Public Class Form1
                         ' category names.
                         If Label1.Text = "Category" And Mid(CM(I), 1, 5) = Temp1 Then
                             Manufacturer.Items.Add(MfgNames(Val(Mid(CM(I), 6, 5))) & Space(500) & "0000" & Mid(CM(I), 6, 5))
-                            KountMe = KountMe + 1
+                            MfgAdded = MfgAdded + 1
                             ' The last match is kept so that a single result can be selected
                             ' without searching again.
                             TempMf = I 'record pointer
@@ -506,18 +506,18 @@ Partial Public Class Form1
 
                         If Label1.Text = "Manufacturer" And Mid(CM(I), 6, 5) = Temp1 Then ' catname set Manufacturer
                             Manufacturer.Items.Add(CatNames(Val(Mid(CM(I), 1, 5))) & Space(500) & "0000" & Mid(CM(I), 1, 5))
-                            KountMe = KountMe + 1
+                            MfgAdded = MfgAdded + 1
                             TempMf = I
                         End If
                     Loop Until CM(I) = Nothing
-                    If Label1.Text = "Category" And KountMe = 1 Then
+                    If Label1.Text = "Category" And MfgAdded = 1 Then
                         Manufacturer.Text = MfgNames(Val((Mid(CM(TempMf), 6, 5)))) & Space(500) & "0000" & Mid(CM(TempMf), 6, 5)
                     End If
-                    If Label1.Text = "Manufacturer" And KountMe = 1 Then
+                    If Label1.Text = "Manufacturer" And MfgAdded = 1 Then
                         Manufacturer.Text = CatNames(Val((Mid(CM(TempMf), 1, 5)))) & Space(500) & "0000" & Mid(CM(TempMf), 1, 5)
                     End If
                 Else
-                    KountMe = 0
+                    MfgAdded = 0
                     B = Nothing
                     Temp1 = Mid(Category.Text, Len(Category.Text) - 4, 5)
                     For I = 1 To MaxIt
@@ -526,11 +526,11 @@ Partial Public Class Form1
                             If B <> CStr(CType(Mid(Edit(I), 6, 5), String)) Then
                                 B = CStr(CType(Mid(Edit(I), 6, 5), String))
                                 Manufacturer.Items.Add(MfgNames(Val(B)) & Space(500) & B)
-                                KountMe = KountMe + 1
+                                MfgAdded = MfgAdded + 1
                             End If
                         End If
                     Next I
-                    If KountMe = 1 Then Manufacturer.Text = MfgNames(Val(B)) & Space(500) & B
+                    If MfgAdded = 1 Then Manufacturer.Text = MfgNames(Val(B)) & Space(500) & B
                 End If
             End If
 

@@ -389,6 +389,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Update_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Update01.Click, Update02.Click, Update03.Click, Update04.Click, Update05.Click, Update06.Click, Update07.Click, Update08.Click, Update09.Click, Update10.Click, Update11.Click, Update12.Click
         ActionBox.Text = "Contribute Information"
-        Button1_Click_1(sender, e)
+        Button1_Click(sender, e)
     End Sub
 End Class

@@ -36,7 +36,7 @@ Partial Public Class Form1
     Public HC(12), HM(12), HG(12), HN(12), HV(12), HD(12), HX(12), TTPass(12) As String
     Public Local As Integer = 0
     Public KeyTest(6), DBKeyTest(6), PSKeyTest(6) As String
-    Dim Rocket As String = My.Computer.FileSystem.SpecialDirectories.Temp
+    Dim TempFolder As String = My.Computer.FileSystem.SpecialDirectories.Temp
 
     Public LogDupe As Integer = 0
     Public Logs(20) As Integer

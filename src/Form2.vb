@@ -206,7 +206,7 @@ Public Class Form2
     ''' reloads Config.dat, Database.dat, Collection.dat and Pass.txt every time the picture box
     ''' visibility changes. It always starts the batch at slot 1.
     ''' </summary>
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.VisibleChanged
+    Private Sub PictureBox1_VisibleChanged(sender As Object, e As EventArgs) Handles PictureBox1.VisibleChanged
         Dim NameLine, ReturnNow, YesSW, CndChg As String
         ReturnNow = Chr(13)
         NameLine = ""

@@ -5,7 +5,7 @@ Public Class Form3
     ''' Runs on Load. Only one page is shown, checked in order: the report, then the registration
     ''' page, then the Learning Center address from Pass.txt.
     ''' </summary>
-    Private Sub Label1_Click(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LineIn = Nothing
         WebBrowser1.Visible = False
         WebBrowser2.Visible = False

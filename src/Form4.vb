@@ -17,7 +17,7 @@ Public Class Form4
         End If
     End Sub
 
-    Private Sub Label1_Click(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form4_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Lets Escape reach the KeyDown handler whatever control has focus.
         Me.KeyPreview = 1
         Dim a As Integer
@@ -206,7 +206,7 @@ Public Class Form4
         Me.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub Form7_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Form4_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If (e.KeyCode = Windows.Forms.Keys.Escape) Then Me.Close()
     End Sub
     ''' <summary>

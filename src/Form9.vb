@@ -5,7 +5,7 @@ Public Class Form9
     Public IDSave As String
     Public MailSave As String
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form9_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SavePath = Form1.Cfg(1)
         TextBox1.Text = Form1.Cfg(1)
         TextBox2.Text = Form1.Cfg(2)
@@ -230,23 +230,23 @@ Public Class Form9
         Dim WW As Integer
         Dim CT As Integer
         Dim ET As Integer
-        Dim EPS As Integer
-        Dim stsu As String
+        Dim CollectionIndex As Integer
+        Dim SyncName As String
         Dim OK6(13) As String
         
-        stsu = LCase(Form1.Cfg(23).Replace(" ", ""))
-        stsu = Strings.Right(stsu, 5)
-        stsu = Form1.Cfg(22) & "-" & stsu
+        SyncName = LCase(Form1.Cfg(23).Replace(" ", ""))
+        SyncName = Strings.Right(SyncName, 5)
+        SyncName = Form1.Cfg(22) & "-" & SyncName
 
         If MsgBox("Restoring a Sync point will replace every item in every list with the last back-up to the server. Are you connected to the internet and do you want to proceed?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
             Try
-                My.Computer.Network.DownloadFile("http://www.collector-site.example/00zyxwvut12453/sync/" & stsu & "_Database.dat", Form1.Datapath & "Database.dat", "", "", True, 120, True)
+                My.Computer.Network.DownloadFile("http://www.collector-site.example/00zyxwvut12453/sync/" & SyncName & "_Database.dat", Form1.Datapath & "Database.dat", "", "", True, 120, True)
 
                 MM = 0
                 WW = 0
                 CT = 0
-                EPS = -1
+                CollectionIndex = -1
                 System.Array.Clear(Form1.Collection, 0, 150001)
                 FileOpen(1, Form1.Datapath & "Database.dat", OpenMode.Input)
                 Do
@@ -256,8 +256,8 @@ Public Class Form9
                     If Mid(LineIn, 1, 2) = "02" Then WW = WW + 1
                     If Mid(LineIn, 1, 2) = "03" Then CT = CT + 1
                     If Val(Mid(LineIn, 1, 2)) > 3 Then ET = ET + 1
-                    EPS = EPS + 1
-                    Form1.Collection(EPS) = LineIn
+                    CollectionIndex = CollectionIndex + 1
+                    Form1.Collection(CollectionIndex) = LineIn
                 Loop Until EOF(1)
                 FileClose(1)
 
@@ -300,10 +300,10 @@ Public Class Form9
     End Sub
 
     Friend Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
-        Dim stsu As String
-        stsu = LCase(Form1.Cfg(23).Replace(" ", ""))
-        stsu = Strings.Right(stsu, 5)
-        stsu = Form1.Cfg(22) & "-" & stsu
+        Dim SyncName As String
+        SyncName = LCase(Form1.Cfg(23).Replace(" ", ""))
+        SyncName = Strings.Right(SyncName, 5)
+        SyncName = Form1.Cfg(22) & "-" & SyncName
 
         If Form1.RegStatus <> 1 Then
             MsgBox("Only Collectors with Registered Databases may" & Form1.CR & "back up data to the intenet server.", MsgBoxStyle.Question, "Information")
@@ -314,11 +314,11 @@ Public Class Form9
             Replace(Registration.RegCode.Text & "_" & Registration.RegTo.Text, " ", "_")
 
             Try
-                My.Computer.Network.UploadFile(Form1.Datapath & "Database.dat", New Uri("ftp://collector-site.example/backups/" & stsu & "_Database.dat." & Form1.ToddayLong), "backup@collector-site.example", "FTP_PASSWORD_PLACEHOLDER", True, 120)
+                My.Computer.Network.UploadFile(Form1.Datapath & "Database.dat", New Uri("ftp://collector-site.example/backups/" & SyncName & "_Database.dat." & Form1.ToddayLong), "backup@collector-site.example", "FTP_PASSWORD_PLACEHOLDER", True, 120)
                 Application.DoEvents()
-                My.Computer.Network.UploadFile(Form1.Path & "Config.dat", New Uri("ftp://collector-site.example/configs/" & stsu & "_Config.dat." & Form1.ToddayLong), "backup@collector-site.example", "FTP_PASSWORD_PLACEHOLDER", True, 120)
+                My.Computer.Network.UploadFile(Form1.Path & "Config.dat", New Uri("ftp://collector-site.example/configs/" & SyncName & "_Config.dat." & Form1.ToddayLong), "backup@collector-site.example", "FTP_PASSWORD_PLACEHOLDER", True, 120)
                 Application.DoEvents()
-                My.Computer.Network.UploadFile(Form1.Datapath & "Database.dat", New Uri("ftp://collector-site.example/sync/" & stsu & "_Database.dat"), "backup@collector-site.example", "FTP_PASSWORD_PLACEHOLDER", True, 120)
+                My.Computer.Network.UploadFile(Form1.Datapath & "Database.dat", New Uri("ftp://collector-site.example/sync/" & SyncName & "_Database.dat"), "backup@collector-site.example", "FTP_PASSWORD_PLACEHOLDER", True, 120)
                 Application.DoEvents()
 
                 If Form1.Logs(12) <> 1 Then

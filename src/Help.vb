@@ -7,7 +7,7 @@ Public Class Help
     Public Path As String
     Public Cfg(25) As String
 #Region "Form"
-    Private Sub A1(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Help_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' Lets the form see Escape in Form_KeyDown even when a child control, such as the browser,
         ' has focus.
         KeyPreview = True

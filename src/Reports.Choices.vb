@@ -82,23 +82,23 @@ Partial Public Class Reports
                 Array.Clear(Edit, 1, 150000)
                 Button2.Enabled = False
             Else
-                ' ardis(x) has x+1 slots, and slot 0 stays Nothing. Array.Sort puts Nothing first,
+                ' SortedLines(x) has x+1 slots, and slot 0 stays Nothing. Array.Sort puts Nothing first,
                 ' so the sorted lines land in slots 1 to x.
-                Dim ardis(x) As String
+                Dim SortedLines(x) As String
                 FileOpen(1, Path & "discard.dat", OpenMode.Input)
                 v = 0
                 ' This reads the lines back one per slot. The count matches x only if each written
                 ' line stays a single line.
                 Do
                     v += 1
-                    ardis(v) = LineInput(1)
+                    SortedLines(v) = LineInput(1)
                 Loop Until EOF(1) = True
                 FileClose(1)
-                Array.Sort(ardis)
+                Array.Sort(SortedLines)
                 For t = 1 To x
-                    SearchText(t) = ardis(t)
+                    SearchText(t) = SortedLines(t)
                 Next t
-                Array.Clear(ardis, 1, x)
+                Array.Clear(SortedLines, 1, x)
                 t = 0 : Dim u1 As String = ""
                 Do
                     t += 1
@@ -121,7 +121,7 @@ Partial Public Class Reports
     ''' This runs on every text change. Setting "Saved" below raises it again, but the "unsaved"
     ''' test then fails, so it does not write twice.
     ''' </summary>
-    Private Sub Report_Status_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Report_Status.TextChanged
+    Private Sub Report_Status_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Report_Status.TextChanged
         Dim x As Long = 0, m As String = "", sz As String = "5", fnt As String = "Arial", style1 As String = "BOLD", style2 As String = "ITALIC", color As String = "BLACK"
         ' The "unsaved" test is case-sensitive, but the style is compared lowercased.
         If Report_Status.Text = "unsaved" And LCase(Report_Style.Text) = "custom" Then
@@ -234,14 +234,14 @@ Partial Public Class Reports
     End Sub
 
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
-        Dim fbdg19 As New FolderBrowserDialog
-        fbdg19.Description = "Please select a folder to save your file."
-        fbdg19.ShowNewFolderButton = True
-        fbdg19.RootFolder = Environment.SpecialFolder.MyComputer
-        If fbdg19.ShowDialog = Windows.Forms.DialogResult.OK Then
+        Dim FolderDialog As New FolderBrowserDialog
+        FolderDialog.Description = "Please select a folder to save your file."
+        FolderDialog.ShowNewFolderButton = True
+        FolderDialog.RootFolder = Environment.SpecialFolder.MyComputer
+        If FolderDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The chosen folder gets "\Collection.csv" appended. Cancelling leaves the text
             ' unchanged.
-            FolderChoiceTextBox.Text = fbdg19.SelectedPath & "\Collection.csv"
+            FolderChoiceTextBox.Text = FolderDialog.SelectedPath & "\Collection.csv"
         End If
     End Sub
 End Class

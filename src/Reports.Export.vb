@@ -19,8 +19,8 @@ Partial Public Class Reports
         Dim j As Long
         Dim K As Long
         Dim X As Long
-        Dim Resty As String
-        Dim Indy As String, Favs As String, Ownd As String, Wanted As String, Notes As String
+        Dim ItemRecord As String
+        Dim ItemLine As String, Favs As String, Ownd As String, Wanted As String, Notes As String
         Dim CheckP As Object
         Dim Temp As String
         Dim AddCurlieLater As String
@@ -80,28 +80,28 @@ Partial Public Class Reports
 
             ' Characters 11-16 of the collection entry are the item number, mapped through RVL to
             ' the item record.
-            Resty = Form1.Items(Form1.RVL(Val(Mid(Form1.Collection(X), 11, 6)))) 'Grab the item data record
+            ItemRecord = Form1.Items(Form1.RVL(Val(Mid(Form1.Collection(X), 11, 6)))) 'Grab the item data record
             K = 17
             J = K
 
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
 
             ' The name runs from position 17 up to, but not including, the next "|".
-            Indy = Mid(Resty, K, (J - K)) 'Grab the item name, minus the last character
+            ItemLine = Mid(ItemRecord, K, (J - K)) 'Grab the item name, minus the last character
 
-            Indy = Indy.Replace("^", "") 'Ditch any ^ characters
+            ItemLine = ItemLine.Replace("^", "") 'Ditch any ^ characters
 
             K = J + 1
             J = K
 
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
-            Favs = Mid(Resty, K, (J - K))
+            Favs = Mid(ItemRecord, K, (J - K))
 
             If Trim(Favs) = "|" Then Favs = Nothing
 
@@ -110,79 +110,79 @@ Partial Public Class Reports
 
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
-            Ownd = Mid(Resty, K, (J - K))
+            Ownd = Mid(ItemRecord, K, (J - K))
 
             If Trim(Ownd) = "|" Then Ownd = Nothing
 
             K = J
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
             K = J
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
             K = J
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
             K = J
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
 
             ' After owned, three fields are skipped, so Wanted is the seventh "|" field, counting
             ' the name as the first.
-            Wanted = Mid(Resty, K + 1, J - K - 1)
+            Wanted = Mid(ItemRecord, K + 1, J - K - 1)
 
 
             K = J
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
             J = K
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
             K = J
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
             K = J
             Do
                 J = J + 1
-            Loop Until Mid(Resty, J, 1) = "|"
+            Loop Until Mid(ItemRecord, J, 1) = "|"
 
             ' Notes ends up the tenth "|" field, counting the name as the first.
-            Notes = Mid(Resty, K + 1, J - K - 1)
+            Notes = Mid(ItemRecord, K + 1, J - K - 1)
 
             ' Example: name "Car", wanted "X", owned "2" gives "Car [X], 2".
             If Wanted <> Nothing Then
-                Indy = Indy & " [" & Wanted & "]"
+                ItemLine = ItemLine & " [" & Wanted & "]"
             End If
             If Ownd <> Nothing Then
-                Indy = Indy & ", " & Ownd
+                ItemLine = ItemLine & ", " & Ownd
             End If
             If Favs <> Nothing Then
-                Indy = Indy & ", " & Favs
+                ItemLine = ItemLine & ", " & Favs
             End If
             ' Characters 1-2 of the collection entry index CollChoice.
             Print(1, Q + CollChoice(Mid(Form1.Collection(X), 1, 2)))
 
-            If CheckBox13.Checked Then Print(1, S & Form1.CatNames(Val(Mid(Resty, 1, 5))))
+            If CheckBox13.Checked Then Print(1, S & Form1.CatNames(Val(Mid(ItemRecord, 1, 5))))
             ' A "-" entry means none, so an empty field is still written to keep the columns
             ' aligned.
-            If CheckBox14.Checked Then If Form1.MfgNames(Val(Mid(Resty, 6, 5))) <> "-" Then Print(1, S & Form1.MfgNames(Val(Mid(Resty, 6, 5)))) Else Print(1, S & "")
-            If CheckBox15.Checked Then If Form1.GrpNames(Val(Mid(Resty, 11, 5))) <> "-" Then Print(1, S & Form1.GrpNames(Val(Mid(Resty, 11, 5)))) Else Print(1, S & "")
-            If CheckBox16.Checked Then Print(1, S & Indy)
+            If CheckBox14.Checked Then If Form1.MfgNames(Val(Mid(ItemRecord, 6, 5))) <> "-" Then Print(1, S & Form1.MfgNames(Val(Mid(ItemRecord, 6, 5)))) Else Print(1, S & "")
+            If CheckBox15.Checked Then If Form1.GrpNames(Val(Mid(ItemRecord, 11, 5))) <> "-" Then Print(1, S & Form1.GrpNames(Val(Mid(ItemRecord, 11, 5)))) Else Print(1, S & "")
+            If CheckBox16.Checked Then Print(1, S & ItemLine)
             If CheckBox17.Checked Then Print(1, S & Notes)
             If CheckBox18.Checked Then Print(1, S & Mid(Form1.Collection(X), 3, 2) & "/" & Mid(Form1.Collection(X), 5, 2) & "/" & Mid(Form1.Collection(X), 7, 4))
 

@@ -14,7 +14,7 @@ Partial Public Class Reports
     ''' Prepares the report screen: resolves paths and currency, loads the preview page, fills the
     ''' collection list from Collection.dat, then selects the Custom style.
     ''' </summary>
-    Private Sub lblstartlbl_Click(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Reports_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim rec As Integer = 0
         Dim choice As String
         Form1.FormBack = 3

@@ -2,7 +2,7 @@ Imports Collector_Database
 
 Public Class StartupTests
     <Fact>
-    Public Sub Thread001And002LoadAndCountTheNameLists()
+    Public Sub TheCategoryAndManufacturerLoadsFillAndCountTheNameLists()
         Dim names = Path.Combine(Path.GetTempPath(), "cdb-names") & "/"
         Directory.CreateDirectory(names)
         File.WriteAllText(names & "Master_Cat.idx", "Figures" & vbLf & "Cards" & vbLf & "ZZ Version" & vbLf)
@@ -10,8 +10,8 @@ Public Class StartupTests
         ' The form is made on the program's UI thread, as every other: a form made first on a
         ' test's thread would leave the later pictures' loads without a thread to finish them.
         Dim main = OnUi(Function() New Form1 With {.Path = names})
-        main.Thread001()
-        main.Thread002()
+        main.LoadCategoryNames()
+        main.LoadManufacturerNames()
         Assert.Equal({"Figures", "Cards", "ZZ Version", Nothing}, main.CatNames.Skip(1).Take(4))
         Assert.Equal({"Various", "Acme", Nothing}, main.MfgNames.Skip(1).Take(3))
         Assert.Equal("2", main.GenAll(1))
