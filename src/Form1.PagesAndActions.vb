@@ -45,7 +45,7 @@ Partial Public Class Form1
     ''' WorkBox first can clear the dependent lists.
     ''' </summary>
     Private Sub Label4_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.VisibleChanged
-        Dim Temp1, Temp2, Temp3, Temp4, Temp5, Temp6 As String
+        Dim Temp1, Temp2, Temp3, Temp4, Temp5 As String
         Temp1 = Category.Text
         Temp2 = Manufacturer.Text
         Temp3 = Group.Text

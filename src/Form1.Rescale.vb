@@ -1,7 +1,6 @@
 Imports System.Data.OleDb
 Imports System.ComponentModel
 Imports System.Security.Permissions
-Imports myUserControls
 Imports Microsoft.Win32
 
 Partial Public Class Form1

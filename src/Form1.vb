@@ -10,7 +10,6 @@ Partial Public Class Form1
     ''' changing it later does not resize them.
     ''' </summary>
     Public MaxIt As Integer = 250000
-    Public Killit As String = Nothing
     Public CR As String = Chr(13)
     Public Q As String = Chr(34)
     ''' <summary>
@@ -32,7 +31,6 @@ Partial Public Class Form1
     Public ASIN(MaxIt) As String
     Public SearchText(MaxIt), Mirror(MaxIt), Edit(MaxIt), Work(MaxIt) As Object
     Public Items(MaxIt), Collection(MaxIt), PassName(12) As String
-    Public ChekLets(6)
     Public HC(12), HM(12), HG(12), HN(12), HV(12), HD(12), HX(12), TTPass(12) As String
     Public Local As Integer = 0
     Public KeyTest(6), DBKeyTest(6), PSKeyTest(6) As String

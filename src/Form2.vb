@@ -52,7 +52,7 @@ Public Class Form2
     ''' the next slot. The form closes only when there is no next item.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim NameLine, ReturnNow, YesSW, CndChg As String
+        Dim NameLine, ReturnNow As String
         ReturnNow = Chr(13)
         If RecNow = 12 Then
             Form1.Visible = True
@@ -207,11 +207,11 @@ Public Class Form2
     ''' visibility changes. It always starts the batch at slot 1.
     ''' </summary>
     Private Sub PictureBox1_VisibleChanged(sender As Object, e As EventArgs) Handles PictureBox1.VisibleChanged
-        Dim NameLine, ReturnNow, YesSW, CndChg As String
+        Dim NameLine, ReturnNow As String
         ReturnNow = Chr(13)
         NameLine = ""
         RecNow = 1
-        Dim X, sw As Integer
+        Dim X As Integer
         Dim DS As String
         Dim LT As Integer = 100
         ' The separator found in CStr(Now) picks the date layout: "/" gives LT 0, "." gives LT 1,

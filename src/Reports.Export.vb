@@ -15,7 +15,6 @@ Partial Public Class Reports
 
     Private Sub Button20_Click(sender As Object, e As EventArgs) Handles Button20.Click
 
-        Dim i As Long
         Dim j As Long
         Dim K As Long
         Dim X As Long
@@ -23,7 +22,6 @@ Partial Public Class Reports
         Dim ItemLine As String, Favs As String, Ownd As String, Wanted As String, Notes As String
         Dim CheckP As Object
         Dim Temp As String
-        Dim AddCurlieLater As String
 
         Temp = Nothing
 
