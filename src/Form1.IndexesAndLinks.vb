@@ -292,8 +292,6 @@ Partial Public Class Form1
         ' records use.
         Temp = Trim(Mid(Category.Text, 1, 100)) & "|" & Trim(Mid(Manufacturer.Text, 1, 100)) & "|" & Trim(Mid(Group.Text, 1, 100))
         My.Computer.Clipboard.SetText(Temp)
-        Temp = Nothing
-        Temp = My.Computer.Clipboard.GetText()
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button06.Click

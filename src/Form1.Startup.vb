@@ -434,7 +434,7 @@ Partial Public Class Form1
             If InStr(KeyTest(Today), Mid(Cfg(22), Today, 1)) < 1 Then TestCode = 1
         Next
 
-        If TestCode = 1 Then MsgBox("The Sync ID is Invalid. Internet Backups Will Not Function Until Corrected." & Chr(13) & "It can be corrected in the Program Options from the main screen.")
+        If TestCode = 1 Then MsgBox("The Sync ID is Invalid. Internet Backups Will Not Function Until Corrected." & CR & "It can be corrected in the Program Options from the main screen.")
         ' ************************
 
         If Cfg(23) = "[Evaluation Copy]" Or Mid(Cfg(25), 7, 6) = "A1KXY7" Then
@@ -445,7 +445,7 @@ Partial Public Class Form1
             Try
                 My.Computer.FileSystem.CreateDirectory(Datapath)
             Catch Exception As Exception
-                MsgBox("FATAL ERROR!" & Chr(13) & "Unable to Create Data Path: " & Datapath)
+                MsgBox("FATAL ERROR!" & CR & "Unable to Create Data Path: " & Datapath)
                 End
             End Try
         End If
@@ -530,7 +530,7 @@ Partial Public Class Form1
                         Logs(7) = 1
                     End If
 
-                    If MsgBox("Main Database program must be closed before running update file." & Chr(13) & "Perform download and update now?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "New Database Program Update Available!") <> MsgBoxResult.Yes Then
+                    If MsgBox("Main Database program must be closed before running update file." & CR & "Perform download and update now?", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "New Database Program Update Available!") <> MsgBoxResult.Yes Then
                         Temp = "Option 1"
                     Else
                         FileOpen(214, Path & "Update.dat", OpenMode.Output)

@@ -522,9 +522,9 @@ Partial Public Class Form1
                     Temp1 = Mid(Category.Text, Len(Category.Text) - 4, 5)
                     For I = 1 To MaxIt
                         ' Unlike the Search branch, repeats that are not adjacent are kept here.
-                        If CStr((Mid(Edit(I), 1, 5))) = Temp1 Then 'match cat
-                            If B <> CStr(CType(Mid(Edit(I), 6, 5), String)) Then
-                                B = CStr(CType(Mid(Edit(I), 6, 5), String))
+                        If Mid(Edit(I), 1, 5) = Temp1 Then 'match cat
+                            If B <> Mid(Edit(I), 6, 5) Then
+                                B = Mid(Edit(I), 6, 5)
                                 Manufacturer.Items.Add(MfgNames(Val(B)) & Space(500) & B)
                                 MfgAdded = MfgAdded + 1
                             End If

@@ -427,7 +427,7 @@ Partial Public Class Reports
                     Print(1, "<table width=100%><tr>") ' Print info to file
                     '------------------Content Section--------------------
 
-                    Des = Replace(Des, "''", Chr(34))
+                    Des = Replace(Des, "''", Q)
                     ' Runs after the photo link and all suffixes are added, so a "^" is removed
                     ' from the link address as well as from the text.
                     Des = Des.Replace("^", "")
