@@ -15,26 +15,26 @@ Partial Public Class Form1
     ''' from fields 18 and 19 into GenAll(5), and the dash-based total from field 22 into GenAll(4).
     ''' </summary>
     Public Sub LoadItems()
-        Dim tempint00, tempint01, tempint03, tempint04 As Int32
-        Dim tempstring00, tempstring04 As String
-        Dim tempstring05 As String
-        ' Holds up to 100000 names. Index 0 is never filled by the loop, because tempint03 is
+        Dim RecordCount, DashTotal, NameCount, Pos As Int32
+        Dim ReadText, Field18 As String
+        Dim Field19 As String
+        ' Holds up to 100000 names. Index 0 is never filled by the loop, because NameCount is
         ' raised before each write.
-        Dim ListCatCount(100000) As String
+        Dim NameList(100000) As String
 
-        tempint00 = 0
-        tempint01 = 0
+        RecordCount = 0
+        DashTotal = 0
         ' Slot 0 is kept empty; records are stored from index 1, matching the 1-based counter.
-        Items(tempint00) = Nothing
-        tempstring00 = File.ReadAllText(Path & "Master_Rec.idx")
-        Dim StringReader1 = New StringReader(tempstring00)
+        Items(RecordCount) = Nothing
+        ReadText = File.ReadAllText(Path & "Master_Rec.idx")
+        Dim Reader = New StringReader(ReadText)
 
         ' The reader stops at the first empty line as well as at end of text, because a VB string
         ' compared with Nothing is also equal when empty. Records after a blank line are never
         ' read.
         Do
-            tempint00 = tempint00 + 1
-            tempstring00 = StringReader1.ReadLine()
+            RecordCount = RecordCount + 1
+            ReadText = Reader.ReadLine()
             ' A record with fewer than 23 fields throws on a PC index. The empty Catch skips the
             ' rest of that record, but its line is already in Items. The final Nothing read also
             ' lands here, through Split on Nothing.
@@ -42,102 +42,102 @@ Partial Public Class Form1
                 ' Ticks the progress bar once every Bar records. With Bar = 50, ticks come at
                 ' records 50, 100, 150. The "/" is floating division, so the test is true only
                 ' when Bar divides the count exactly.
-                If tempint00 / Bar = Int(tempint00 / Bar) Then
+                If RecordCount / Bar = Int(RecordCount / Bar) Then
                     Form6.ProgressBar1.Increment(1)
                     Form6.Show()
                     ' Lets the progress form repaint during a long read.
                     Application.DoEvents()
                 End If
-                Items(tempint00) = tempstring00
-                PC = Items(tempint00).Split("|"c)
+                Items(RecordCount) = ReadText
+                PC = Items(RecordCount).Split("|"c)
 
                 ' Field 18 is read as a comma-separated name list. It is skipped when empty or
                 ' when it equals the last name taken from field 18 or from field 19. After a
-                ' split, tempstring04 holds the text after the comma, not the whole field, so that
+                ' split, Field18 holds the text after the comma, not the whole field, so that
                 ' comparison only catches repeats of single-name fields.
-                If (tempstring04 = PC(18)) Or (tempstring04 = PC(19)) Or (PC(18) = Nothing) = True Then
+                If (Field18 = PC(18)) Or (Field18 = PC(19)) Or (PC(18) = Nothing) = True Then
                 Else
-                    tempstring04 = PC(18)
-                    tempint04 = InStr(tempstring04, ",")
-                    If tempint04 > 0 Then
-                        tempint03 = tempint03 + 1
+                    Field18 = PC(18)
+                    Pos = InStr(Field18, ",")
+                    If Pos > 0 Then
+                        NameCount = NameCount + 1
                         ' At most two names are taken per field. "A, B" adds "A" and "B" (the
                         ' second trimmed). "A, B, C" adds only "A", because the remainder "B, C"
                         ' still holds a comma.
-                        ListCatCount(tempint03) = Mid(tempstring04, 1, tempint04 - 1)
-                        tempstring04 = Mid(tempstring04, tempint04 + 1, Len(tempstring04) - tempint04)
-                        tempint04 = InStr(tempstring04, ",")
-                        If tempint04 < 1 Then
-                            tempint03 = tempint03 + 1
-                            ListCatCount(tempint03) = Trim(tempstring04)
+                        NameList(NameCount) = Mid(Field18, 1, Pos - 1)
+                        Field18 = Mid(Field18, Pos + 1, Len(Field18) - Pos)
+                        Pos = InStr(Field18, ",")
+                        If Pos < 1 Then
+                            NameCount = NameCount + 1
+                            NameList(NameCount) = Trim(Field18)
                         End If
                     Else
-                        tempint03 = tempint03 + 1
-                        ListCatCount(tempint03) = tempstring04
+                        NameCount = NameCount + 1
+                        NameList(NameCount) = Field18
                     End If
                 End If
                 ' Field 19 gets the same split. It is also skipped when it equals what
-                ' tempstring04 now holds, so a field 19 that repeats field 18's last name is not
+                ' Field18 now holds, so a field 19 that repeats field 18's last name is not
                 ' added twice in a row.
-                If (tempstring05 = PC(18)) Or (tempstring05 = PC(19)) Or (PC(19) = Nothing) Or (tempstring05 = tempstring04) = True Then
+                If (Field19 = PC(18)) Or (Field19 = PC(19)) Or (PC(19) = Nothing) Or (Field19 = Field18) = True Then
                 Else
-                    tempstring05 = PC(19)
-                    tempint04 = InStr(tempstring05, ",")
-                    ' When field 19 has a comma but equals tempstring04, the Else branch still
+                    Field19 = PC(19)
+                    Pos = InStr(Field19, ",")
+                    ' When field 19 has a comma but equals Field18, the Else branch still
                     ' adds it, as one whole string rather than split.
-                    If tempint04 > 0 And tempstring05 <> tempstring04 Then
-                        tempint03 = tempint03 + 1
-                        ListCatCount(tempint03) = Mid(tempstring05, 1, tempint04 - 1)
-                        tempstring05 = Mid(tempstring05, tempint04 + 1, Len(tempstring05) - tempint04)
-                        tempint04 = InStr(tempstring05, ",")
-                        If tempint04 < 1 Then
-                            tempint03 = tempint03 + 1
-                            ListCatCount(tempint03) = Trim(tempstring05)
+                    If Pos > 0 And Field19 <> Field18 Then
+                        NameCount = NameCount + 1
+                        NameList(NameCount) = Mid(Field19, 1, Pos - 1)
+                        Field19 = Mid(Field19, Pos + 1, Len(Field19) - Pos)
+                        Pos = InStr(Field19, ",")
+                        If Pos < 1 Then
+                            NameCount = NameCount + 1
+                            NameList(NameCount) = Trim(Field19)
                         End If
                     Else
-                        tempint03 = tempint03 + 1
-                        ListCatCount(tempint03) = tempstring05
+                        NameCount = NameCount + 1
+                        NameList(NameCount) = Field19
                     End If
                 End If
-                Dim regex00 As New System.Text.RegularExpressions.Regex("-", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                Dim DashRegex As New System.Text.RegularExpressions.Regex("-", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
                 ' Only records whose field 22 holds a dash add to the total. Each adds 26 minus
                 ' its dash count: 3 dashes add 23, 0 dashes add nothing. Field 22 is counted
                 ' twice, once to test and once to subtract.
-                If regex00.Matches(PC(22)).Count > 0 Then
-                    tempint01 = tempint01 + (26 - regex00.Matches(PC(22)).Count)
+                If DashRegex.Matches(PC(22)).Count > 0 Then
+                    DashTotal = DashTotal + (26 - DashRegex.Matches(PC(22)).Count)
                 End If
             Catch
             End Try
-        Loop Until tempstring00 = Nothing
+        Loop Until ReadText = Nothing
         ' The counter has also counted the final empty read, so the record count is one less.
-        ' Three records end with tempint00 = 4 and MaxItems = 3.
-        MaxItems = tempint00 - 1
+        ' Three records end with RecordCount = 4 and MaxItems = 3.
+        MaxItems = RecordCount - 1
         ' Sorting puts equal names next to each other, so duplicates can be cleared by comparing
         ' neighbours. Unused slots stay Nothing and sort to the front.
-        Array.Sort(ListCatCount)
+        Array.Sort(NameList)
         'Remove Duplicates
-        tempint04 = 1
+        Pos = 1
         Do
             ' Clears the earlier copy of each adjacent pair, so one of each name survives. Starts
             ' at 1 so index 0 has a neighbour, and stops at 100000, the array's upper bound.
-            If ListCatCount(tempint04) = ListCatCount(tempint04 - 1) Then
-                ListCatCount(tempint04 - 1) = Nothing
+            If NameList(Pos) = NameList(Pos - 1) Then
+                NameList(Pos - 1) = Nothing
             End If
-            tempint04 = tempint04 + 1
-        Loop Until tempint04 > 100000
+            Pos = Pos + 1
+        Loop Until Pos > 100000
 
         ' Re-sorts so the cleared slots move back to the front and the surviving names stay in
         ' order.
-        Array.Sort(ListCatCount)
-        tempint04 = 0
+        Array.Sort(NameList)
+        Pos = 0
         Do
             ' Comparing with Nothing also skips empty strings, so blank names never reach the
             ' list.
-            If ListCatCount(tempint04) <> Nothing Then
-                GenAll(5) = GenAll(5) & ListCatCount(tempint04) & ", "
+            If NameList(Pos) <> Nothing Then
+                GenAll(5) = GenAll(5) & NameList(Pos) & ", "
             End If
-            tempint04 = tempint04 + 1
-        Loop Until tempint04 > 100000
+            Pos = Pos + 1
+        Loop Until Pos > 100000
 
         ' These replacements drop entries that are source labels rather than contributor names,
         ' and rewrite some names. String.Replace is case-sensitive and also matches inside longer
@@ -165,7 +165,7 @@ Partial Public Class Form1
         ' Drops the ", " left after the last name. "A, B, " becomes "A, B".
         GenAll(5) = Mid(GenAll(5), 1, Len(GenAll(5)) - 2)
         GenAll(3) = Trim(Str(MaxItems))
-        GenAll(4) = Trim(Str(tempint01))
+        GenAll(4) = Trim(Str(DashTotal))
         ' Incremented only after GenAll(3), GenAll(4) and GenAll(5) are all set.
         ThreadCount = ThreadCount + 1
     End Sub
@@ -175,15 +175,15 @@ Partial Public Class Form1
     ''' and puts their count, less that marker, into GenAll(1).
     ''' </summary>
     Public Sub LoadCategoryNames()
-        Dim tempint00 As Int32
-        tempint00 = 0
-        CatNames(tempint00) = Nothing
-        Dim StringReader1 = New StringReader(File.ReadAllText(Path & "Master_Cat.idx"))
+        Dim LineNo As Int32
+        LineNo = 0
+        CatNames(LineNo) = Nothing
+        Dim Reader = New StringReader(File.ReadAllText(Path & "Master_Cat.idx"))
         Do
-            tempint00 = tempint00 + 1
-            CatNames(tempint00) = StringReader1.ReadLine()
-        Loop Until CatNames(tempint00) = Nothing
-        GenAll(1) = Trim(Str(tempint00 - 2))
+            LineNo = LineNo + 1
+            CatNames(LineNo) = Reader.ReadLine()
+        Loop Until CatNames(LineNo) = Nothing
+        GenAll(1) = Trim(Str(LineNo - 2))
         ThreadCount = ThreadCount + 1
     End Sub
 
@@ -191,15 +191,15 @@ Partial Public Class Form1
     ''' Loads the manufacturer names into MfgNames from index 1 and puts their count into GenAll(2).
     ''' </summary>
     Public Sub LoadManufacturerNames()
-        Dim tempint00 As Int32
-        tempint00 = 0
-        MfgNames(tempint00) = Nothing
-        Dim StringReader1 = New StringReader(File.ReadAllText(Path & "Master_Mfg.idx"))
+        Dim LineNo As Int32
+        LineNo = 0
+        MfgNames(LineNo) = Nothing
+        Dim Reader = New StringReader(File.ReadAllText(Path & "Master_Mfg.idx"))
         Do
-            tempint00 = tempint00 + 1
-            MfgNames(tempint00) = StringReader1.ReadLine()
-        Loop Until MfgNames(tempint00) = Nothing
-        GenAll(2) = Trim(Str(tempint00 - 1))
+            LineNo = LineNo + 1
+            MfgNames(LineNo) = Reader.ReadLine()
+        Loop Until MfgNames(LineNo) = Nothing
+        GenAll(2) = Trim(Str(LineNo - 1))
         ThreadCount = ThreadCount + 1
     End Sub
 
@@ -207,10 +207,10 @@ Partial Public Class Form1
     ''' Splits the newest catalog record, the one with the latest add date in field 21, into PC.
     ''' </summary>
     Private Sub FindNewestItem()
-        Dim tempint00 As Int64
+        Dim RecordNo As Int64
         Dim Newest() As String = Items(1).Split("|"c)
-        For tempint00 = 2 To MaxItems
-            PC = Items(tempint00).Split("|"c)
+        For RecordNo = 2 To MaxItems
+            PC = Items(RecordNo).Split("|"c)
             If PC.Length > 21 AndAlso Val(PC(21)) > Val(Newest(21)) Then Newest = PC
         Next
         PC = Newest
@@ -221,16 +221,16 @@ Partial Public Class Form1
     ''' line, and the last slot written holds that Nothing.
     ''' </summary>
     Private Sub LoadReviews()
-        Dim tempint00 As Int32
-        Dim tempstring00 As String
-        tempint00 = 0
-        RVL(tempint00) = Nothing
-        tempstring00 = File.ReadAllText(Path & "Master_Rev.idx")
-        Dim StringReader1 = New StringReader(tempstring00)
+        Dim LineNo As Int32
+        Dim ReadText As String
+        LineNo = 0
+        RVL(LineNo) = Nothing
+        ReadText = File.ReadAllText(Path & "Master_Rev.idx")
+        Dim Reader = New StringReader(ReadText)
         Do
-            tempint00 = tempint00 + 1
-            RVL(tempint00) = StringReader1.ReadLine()
-        Loop Until RVL(tempint00) = Nothing
+            LineNo = LineNo + 1
+            RVL(LineNo) = Reader.ReadLine()
+        Loop Until RVL(LineNo) = Nothing
         Application.DoEvents()
         ThreadCount = ThreadCount + 1
     End Sub

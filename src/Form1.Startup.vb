@@ -657,13 +657,13 @@ Partial Public Class Form1
         FileClose(42)
 
         Category.Items.Clear()
-        Dim t2 As Thread = _
+        Dim CategoryThread As Thread = _
             New Thread(AddressOf LoadCategoryNames)
-        t2.Start()
+        CategoryThread.Start()
         Manufacturer.Items.Clear()
-        Dim t1 As Thread = _
+        Dim ManufacturerThread As Thread = _
             New Thread(AddressOf LoadManufacturerNames)
-        t1.Start()
+        ManufacturerThread.Start()
         FileOpen(200, Path & "RunLog.txt", OpenMode.Append)
         PrintLine(200, Now & ": Loading Group Names")
         FileClose(200)
@@ -671,10 +671,10 @@ Partial Public Class Form1
         Group.Items.Clear()   ' Master Group Index Load
         GrpNames(X1) = Nothing
         IndexText = File.ReadAllText(Path & "Master_Grp.idx")
-        Dim reader5 As New StringReader(IndexText)
+        Dim GroupReader As New StringReader(IndexText)
         Do
             X1 += 1
-            GrpNames(X1) = reader5.ReadLine
+            GrpNames(X1) = GroupReader.ReadLine
         Loop Until GrpNames(X1) = Nothing
 
         FileOpen(200, Path & "RunLog.txt", OpenMode.Append)
@@ -683,10 +683,10 @@ Partial Public Class Form1
         X1 = 0
         CM(X1) = Nothing
         IndexText = File.ReadAllText(Path & "Master_CM.idx")
-        Dim reader34 As New StringReader(IndexText)
+        Dim CMReader As New StringReader(IndexText)
         Do
             X1 += 1
-            CM(X1) = reader34.ReadLine
+            CM(X1) = CMReader.ReadLine
         Loop Until CM(X1) = Nothing
 
         FileOpen(200, Path & "RunLog.txt", OpenMode.Append)
@@ -695,19 +695,19 @@ Partial Public Class Form1
         X1 = 0
         CMG(X1) = Nothing
         IndexText = File.ReadAllText(Path & "Master_CMG.idx")
-        Dim reader2 As New StringReader(IndexText)
+        Dim CMGReader As New StringReader(IndexText)
         Do
             X1 += 1
-            CMG(X1) = reader2.ReadLine
+            CMG(X1) = CMGReader.ReadLine
         Loop Until CMG(X1) = Nothing
 
-        Dim t4 As Thread = _
+        Dim ReviewThread As Thread = _
         New Thread(AddressOf LoadReviews)
-        t4.Start()
+        ReviewThread.Start()
         Bar = 1400
-        Dim t3 As Thread = _
+        Dim ItemThread As Thread = _
             New Thread(AddressOf LoadItems)
-        t3.Start()
+        ItemThread.Start()
         FileOpen(200, Path & "RunLog.txt", OpenMode.Append)
         PrintLine(200, Now & ": Cleaning up lost files")
         FileClose(200)
