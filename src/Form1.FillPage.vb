@@ -137,25 +137,25 @@ Partial Public Class Form1
 
                     Dim ItemName As String = Nothing
                     Dim ItemDetail As String = Nothing
-                    Dim AA As String = Nothing
-                    Dim AB As String = Nothing
-                    Dim AC As String = Nothing
-                    Dim AD As String = Nothing
-                    Dim AE As String = Nothing
-                    Dim AF As String = Nothing
-                    Dim AG As String = Nothing
-                    Dim AH As String = Nothing
-                    Dim AI As String = Nothing
-                    Dim AJ As String = Nothing
-                    Dim AK As String = Nothing
-                    Dim AL As String = Nothing
-                    Dim AM As String = Nothing
-                    Dim AN As String = Nothing
-                    Dim AO As String = Nothing
-                    Dim AP As String = Nothing
-                    Dim AQ As String = Nothing
-                    Dim AR As String = Nothing
-                    Dim [AS] As String = Nothing
+                    Dim ItemVariation As String = Nothing
+                    Dim ItemWave As String = Nothing
+                    Dim ItemAssortment As String = Nothing
+                    Dim ItemPartNo As String = Nothing
+                    Dim ItemUPC As String = Nothing
+                    Dim ItemISBN As String = Nothing
+                    Dim ItemNIS As String = Nothing
+                    Dim ItemProduced As String = Nothing
+                    Dim ItemNumbered As String = Nothing
+                    Dim ItemYear As String = Nothing
+                    Dim ItemExclusive As String = Nothing
+                    Dim ItemLMC As String = Nothing
+                    Dim ItemLWP As String = Nothing
+                    Dim ItemMIP As String = Nothing
+                    Dim ItemMISP As String = Nothing
+                    Dim ItemDataSource As String = Nothing
+                    Dim ItemPhotoSource As String = Nothing
+                    Dim ItemImage As String = Nothing
+                    Dim ItemRecNo As String = Nothing
 
                     ' Characters 1 to 15 hold the category, manufacturer and group codes read at
                     ' 305 to 312. z is raised before each read, so scanning starts at character 17
@@ -195,71 +195,71 @@ Partial Public Class Form1
                             XDetail(w) = LineIn
                         End If
                         If y = 3 Then
-                            AA = LineIn
+                            ItemVariation = LineIn
                             XVariation(w) = LineIn
                         End If
                         If y = 4 Then
-                            AB = LineIn
+                            ItemWave = LineIn
                             XWave(w) = LineIn
                         End If
                         If y = 5 Then
-                            AC = LineIn
+                            ItemAssortment = LineIn
                             XAsst(w) = LineIn
                         End If
                         If y = 6 Then
-                            AD = LineIn
+                            ItemPartNo = LineIn
                             XPartNo(w) = LineIn
                         End If
                         If y = 7 Then
-                            AE = LineIn
+                            ItemUPC = LineIn
                             XUPC(w) = LineIn
                         End If
                         If y = 8 Then
-                            AF = LineIn
+                            ItemISBN = LineIn
                             XISBN(w) = LineIn
                         End If
                         If y = 9 Then
-                            AG = LineIn
+                            ItemNIS = LineIn
                             XNIS(w) = LineIn
                         End If
                         If y = 10 Then
-                            AH = LineIn
+                            ItemProduced = LineIn
                             XProduced(w) = LineIn
                         End If
                         If y = 11 Then
-                            AI = LineIn
+                            ItemNumbered = LineIn
                             XNumbered(w) = LineIn
                         End If
                         If y = 12 Then
-                            AJ = LineIn
+                            ItemYear = LineIn
                             XYear(w) = LineIn
                         End If
                         If y = 13 Then
-                            AK = LineIn
+                            ItemExclusive = LineIn
                             XExclusive(w) = LineIn
                         End If
                         If y = 14 Then
-                            AL = LineIn
+                            ItemLMC = LineIn
                             XLMC(w) = LineIn
                         End If
                         If y = 15 Then
-                            AM = LineIn
+                            ItemLWP = LineIn
                             XLWP(w) = LineIn
                         End If
                         If y = 16 Then
-                            AN = LineIn
+                            ItemMIP = LineIn
                             XMIP(w) = LineIn
                         End If
                         If y = 17 Then
-                            AO = LineIn
+                            ItemMISP = LineIn
                             XMISP(w) = LineIn
                         End If
                         If y = 18 Then
-                            AP = LineIn
+                            ItemDataSource = LineIn
                             XDataC(w) = LineIn
                         End If
                         If y = 19 Then
-                            AQ = LineIn
+                            ItemPhotoSource = LineIn
                             XPhotoC(w) = LineIn
                         End If
                         If y = 20 Then
@@ -271,21 +271,21 @@ Partial Public Class Form1
                             XPageNo(w) = LineIn
                         End If
                         If y = 22 Then
-                            AR = Trim(LineIn)
+                            ItemImage = Trim(LineIn)
                             XImg(w) = Trim(LineIn)
                             If LineIn <> Nothing Then
                                 ' For a non-empty image field, the first 7 characters are the
                                 ' image base name. Characters 8 to 33 are the 26-position photo
                                 ' mask, one position for each letter a to z.
-                                AR = Trim(Mid(LineIn, 1, 7))
-                                XImg(w) = AR
+                                ItemImage = Trim(Mid(LineIn, 1, 7))
+                                XImg(w) = ItemImage
                                 XImgAll(w) = Mid(LineIn, 8, 26)
                             End If
                         End If
                         ' Field 23 comes last, so the image field from 22 is already set when the
                         ' local photo scan below runs.
                         If y = 23 Then
-                            [AS] = LineIn
+                            ItemRecNo = LineIn
                             XRecNo(w) = LineIn
 
                             ' Reset for each item so that a local folder chosen for the previous
@@ -330,7 +330,7 @@ Partial Public Class Form1
                                 ' 3 checks C:\qaz\1\123c.jpg; the subfolder is the record number's
                                 ' first character.
                                 For I = 1 To 26
-                                    If My.Computer.FileSystem.FileExists("C:\qaz\" + Mid([AS], 1, 1) + "\" + [AS] + Chr(96 + I) + ".jpg") Then
+                                    If My.Computer.FileSystem.FileExists("C:\qaz\" + Mid(ItemRecNo, 1, 1) + "\" + ItemRecNo + Chr(96 + I) + ".jpg") Then
                                         ' The Mid statement never lengthens the string, so a mask
                                         ' shorter than 26 characters keeps no letter beyond its
                                         ' end.
@@ -344,11 +344,11 @@ Partial Public Class Form1
                                 If XImgAll(w) = "--------------------------" Then
                                     XImgAll(w) = Nothing
                                 Else
-                                    AR = [AS]
-                                    XImg(w) = [AS]
+                                    ItemImage = ItemRecNo
+                                    XImg(w) = ItemRecNo
                                 End If
 
-                                ImgPath = "C:\QAZ\" + Mid([AS], 1, 1) + "\"
+                                ImgPath = "C:\QAZ\" + Mid(ItemRecNo, 1, 1) + "\"
 
                             End If
 
@@ -389,7 +389,7 @@ Partial Public Class Form1
                     ' Text0 is the one-line description. Example: name "Robot", NIS "X", detail
                     ' "with stand" and variation "red" give "Robot [X] with stand, red".
                     Text0 = ItemName
-                    If AG <> Nothing Then Text0 += " [" + AG + "]"
+                    If ItemNIS <> Nothing Then Text0 += " [" + ItemNIS + "]"
 
                     ' Text that starts with "with ", "for " or "includ" reads as a continuation
                     ' and gets no comma before it.
@@ -404,22 +404,22 @@ Partial Public Class Form1
 
                     End If
 
-                    If AA <> Nothing Then
+                    If ItemVariation <> Nothing Then
                         B = 1
-                        If Mid(AA, 1, 5) = "with " Then B = 0
-                        If Mid(AA, 1, 4) = "for " Then B = 0
-                        If Mid(AA, 1, 6) = "includ" Then B = 0
+                        If Mid(ItemVariation, 1, 5) = "with " Then B = 0
+                        If Mid(ItemVariation, 1, 4) = "for " Then B = 0
+                        If Mid(ItemVariation, 1, 6) = "includ" Then B = 0
 
                         If B = 1 Then Text0 += ","
-                        Text0 += " " + AA
+                        Text0 += " " + ItemVariation
 
                     End If
 
-                    If AH <> Nothing Then Text0 += ", " + AH + " produced"
+                    If ItemProduced <> Nothing Then Text0 += ", " + ItemProduced + " produced"
                     ' Only "y" or "Y" counts as numbered.
-                    If LCase(AI) = "y" Then Text0 += ", individually numbered"
-                    If AK <> Nothing Then Text0 += ", exclusive to " + AK
-                    If AJ <> Nothing Then Text0 += " (" + AJ + ")"
+                    If LCase(ItemNumbered) = "y" Then Text0 += ", individually numbered"
+                    If ItemExclusive <> Nothing Then Text0 += ", exclusive to " + ItemExclusive
+                    If ItemYear <> Nothing Then Text0 += " (" + ItemYear + ")"
 
                     ' Captured before the blank line and the ID lines are added, so HN keeps only
                     ' the one-line description.
@@ -427,42 +427,42 @@ Partial Public Class Form1
 
                     ' Short title made of the name, variation and year only.
                     HeaderText = ItemName
-                    If AA <> Nothing Then HeaderText = HeaderText + ", " + AA
-                    If AJ <> Nothing Then HeaderText = HeaderText + " (" + AJ + ")"
+                    If ItemVariation <> Nothing Then HeaderText = HeaderText + ", " + ItemVariation
+                    If ItemYear <> Nothing Then HeaderText = HeaderText + " (" + ItemYear + ")"
 
                     HeaderText = HeaderText.Replace("^", "")
 
                     Text0 += CR + CR
 
                     ' Each ID line goes into the full text and, as one sentence, into HX.
-                    If AB <> Nothing Then
-                        Text0 += "Production wave: " + AB + CR
+                    If ItemWave <> Nothing Then
+                        Text0 += "Production wave: " + ItemWave + CR
                         y = 1
-                        HX(A) += "Production wave: " + AB + ". "
+                        HX(A) += "Production wave: " + ItemWave + ". "
                     End If
 
-                    If AC <> Nothing Then
-                        Text0 += "Assortment: " + AC + CR
+                    If ItemAssortment <> Nothing Then
+                        Text0 += "Assortment: " + ItemAssortment + CR
                         y = 1
-                        HX(A) += "Assortment: " + AC + ". "
+                        HX(A) += "Assortment: " + ItemAssortment + ". "
                     End If
 
-                    If AD <> Nothing Then
-                        Text0 += "Part No.: " + AD + CR
+                    If ItemPartNo <> Nothing Then
+                        Text0 += "Part No.: " + ItemPartNo + CR
                         y = 1
-                        HX(A) += "Part No.: " + AD + ". "
+                        HX(A) += "Part No.: " + ItemPartNo + ". "
                     End If
 
-                    If AE <> Nothing Then
-                        Text0 += "UPC: " + AE + CR
+                    If ItemUPC <> Nothing Then
+                        Text0 += "UPC: " + ItemUPC + CR
                         y = 1
-                        HX(A) += "UPC: " + AE + ". "
+                        HX(A) += "UPC: " + ItemUPC + ". "
                     End If
 
-                    If AF <> Nothing Then
-                        Text0 += "ISBN: " + AF + CR
+                    If ItemISBN <> Nothing Then
+                        Text0 += "ISBN: " + ItemISBN + CR
                         y = 1
-                        HX(A) += "ISBN: " + AF + ". "
+                        HX(A) += "ISBN: " + ItemISBN + ". "
                     End If
 
                     ' Adds one blank line after the ID block, and only if an ID line was written.
@@ -495,10 +495,10 @@ Partial Public Class Form1
                     ' Multiplies each price guide value by the rate in CVal. Val and Str always
                     ' use '.' as the decimal mark whatever the locale, so the InStr searches below
                     ' find it.
-                    LMCcvt = Trim(Str(Val(AL) * Val(CVal)))
-                    LWPcvt = Trim(Str(Val(AM) * Val(CVal)))
-                    MIPcvt = Trim(Str(Val(AN) * Val(CVal)))
-                    MISPcvt = Trim(Str(Val(AO) * Val(CVal)))
+                    LMCcvt = Trim(Str(Val(ItemLMC) * Val(CVal)))
+                    LWPcvt = Trim(Str(Val(ItemLWP) * Val(CVal)))
+                    MIPcvt = Trim(Str(Val(ItemMIP) * Val(CVal)))
+                    MISPcvt = Trim(Str(Val(ItemMISP) * Val(CVal)))
 
                     ' Cuts each price to two decimals without rounding. Examples: "12" becomes
                     ' "12.00", "12.5" becomes "12.50", and "3.14159" becomes "3.14".
@@ -559,27 +559,27 @@ Partial Public Class Form1
                     Header += CSign + MISPcvt + " \line "
 
                     Stripped = Nothing
-                    If AP <> Nothing Then
-                        Text0 += "Data Source(s):" + CR + AP + CR
-                        HD(A) += "Data Source(s):" + AP + ". "
+                    If ItemDataSource <> Nothing Then
+                        Text0 += "Data Source(s):" + CR + ItemDataSource + CR
+                        HD(A) += "Data Source(s):" + ItemDataSource + ". "
                     End If
-                    If AQ <> Nothing Then
-                        Text0 += "Photo Source(s):" + CR + AQ + CR
-                        HD(A) += "Photo Source(s):" + AQ + ". "
+                    If ItemPhotoSource <> Nothing Then
+                        Text0 += "Photo Source(s):" + CR + ItemPhotoSource + CR
+                        HD(A) += "Photo Source(s):" + ItemPhotoSource + ". "
                     End If
 
                     ' Whenever either source exists, HD is rebuilt from scratch. Example: data "a"
                     ' and photos "b" give "Source(s) - Data: a /  Photos: b", with two spaces
                     ' after the slash.
-                    If AP <> Nothing Or AQ <> Nothing Then
+                    If ItemDataSource <> Nothing Or ItemPhotoSource <> Nothing Then
                         HD(A) = "Source(s) -"
-                        If AP <> Nothing Then HD(A) += " Data: " + AP
-                        If AP <> Nothing And AQ <> Nothing Then HD(A) += " / "
-                        If AQ <> Nothing Then HD(A) += " Photos: " + AQ
+                        If ItemDataSource <> Nothing Then HD(A) += " Data: " + ItemDataSource
+                        If ItemDataSource <> Nothing And ItemPhotoSource <> Nothing Then HD(A) += " / "
+                        If ItemPhotoSource <> Nothing Then HD(A) += " Photos: " + ItemPhotoSource
                     End If
 
-                    If AP <> Nothing Then Header += "\line \i Data Source(s):" + AP + " \i0 "
-                    If AQ <> Nothing Then Header += "\line \i Photo Source(s):" + AQ + " \i0 "
+                    If ItemDataSource <> Nothing Then Header += "\line \i Data Source(s):" + ItemDataSource + " \i0 "
+                    If ItemPhotoSource <> Nothing Then Header += "\line \i Photo Source(s):" + ItemPhotoSource + " \i0 "
 
                     Header += "}"
 
@@ -612,9 +612,9 @@ Partial Public Class Form1
                     ' Photo 'a' is tried first. An empty Registration.SubExp gives nophoto.jpg,
                     ' and a missing or all-dash image field gives Missing.jpg, which wins because
                     ' it is checked last.
-                    ImgName = ImgPath + LCase(AR) + "a.jpg"
+                    ImgName = ImgPath + LCase(ItemImage) + "a.jpg"
                     If Registration.SubExp.Text = Nothing Then ImgName = Path + "nophoto.jpg"
-                    If AR = Nothing Or AR = "--------------------------" Then ImgName = Path + "Missing.jpg"
+                    If ItemImage = Nothing Or ItemImage = "--------------------------" Then ImgName = Path + "Missing.jpg"
 
                     If WorkBox.Text <> "Catalog" Then
 
@@ -736,7 +736,7 @@ Partial Public Class Form1
                     If w = 1 Then
 
                         ' Catalog record number. In collection mode, 642 replaces it.
-                        RecNo1.Text = [AS]
+                        RecNo1.Text = ItemRecNo
                         ' In Catalog mode the icons are marked from every Collection entry that
                         ' carries this item's serial. Example: record "123" pads to "000123".
                         ' Status 01 means owned, 02 spare, and 03 or 04 wanted, and several
@@ -744,7 +744,7 @@ Partial Public Class Form1
                         ' the first empty entry, so Collection must hold an empty entry after its
                         ' last record.
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt01.Visible = False
                             SpareIt01.Visible = False
                             WantIt01.Visible = False
@@ -855,7 +855,7 @@ Partial Public Class Form1
 
                         ' When Cfg(13) is "1", the record number appears on this slot's label.
                         If Cfg(13) = "1" Then
-                            BookPhoto1.Text = [AS]
+                            BookPhoto1.Text = ItemRecNo
                             BookPhoto1.Visible = True
                         End If
 
@@ -877,7 +877,7 @@ Partial Public Class Form1
 
                         ' ASIN is indexed by the record number. An empty or non-numeric record
                         ' number reads index 0.
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart01.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart01.Visible = True
 
                         ' Only values of 11 to 14 characters count as a UPC. Other lengths are
                         ' cleared in XUPC too, so later readers of XUPC see Nothing.
@@ -930,10 +930,10 @@ Partial Public Class Form1
                     ' Slot 2, with the same steps as slot 1.
                     If w = 2 Then
 
-                        RecNo2.Text = [AS]
+                        RecNo2.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt02.Visible = False
                             SpareIt02.Visible = False
                             WantIt02.Visible = False
@@ -1019,7 +1019,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto2.Text = [AS]
+                            BookPhoto2.Text = ItemRecNo
                             BookPhoto2.Visible = True
                         End If
 
@@ -1036,7 +1036,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart02.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart02.Visible = True
 
                         If Len(XUPC(2)) < 11 Or Len(XUPC(2)) > 14 Then XUPC(2) = Nothing
 
@@ -1077,10 +1077,10 @@ Partial Public Class Form1
                     ' Slot 3, with the same steps as slot 1.
                     If w = 3 Then
 
-                        RecNo3.Text = [AS]
+                        RecNo3.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt03.Visible = False
                             SpareIt03.Visible = False
                             WantIt03.Visible = False
@@ -1165,7 +1165,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto3.Text = [AS]
+                            BookPhoto3.Text = ItemRecNo
                             BookPhoto3.Visible = True
                         End If
 
@@ -1182,7 +1182,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart03.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart03.Visible = True
 
                         If Len(XUPC(3)) < 11 Or Len(XUPC(3)) > 14 Then XUPC(3) = Nothing
 
@@ -1223,10 +1223,10 @@ Partial Public Class Form1
                     ' Slot 4, with the same steps as slot 1.
                     If w = 4 Then
 
-                        RecNo4.Text = [AS]
+                        RecNo4.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt04.Visible = False
                             SpareIt04.Visible = False
                             WantIt04.Visible = False
@@ -1311,7 +1311,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto4.Text = [AS]
+                            BookPhoto4.Text = ItemRecNo
                             BookPhoto4.Visible = True
                         End If
 
@@ -1328,7 +1328,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart04.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart04.Visible = True
 
                         If Len(XUPC(4)) < 11 Or Len(XUPC(4)) > 14 Then XUPC(4) = Nothing
 
@@ -1369,10 +1369,10 @@ Partial Public Class Form1
                     ' Slot 5, with the same steps as slot 1.
                     If w = 5 Then
 
-                        RecNo5.Text = [AS]
+                        RecNo5.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt05.Visible = False
                             SpareIt05.Visible = False
                             WantIt05.Visible = False
@@ -1457,7 +1457,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto5.Text = [AS]
+                            BookPhoto5.Text = ItemRecNo
                             BookPhoto5.Visible = True
                         End If
 
@@ -1474,7 +1474,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart05.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart05.Visible = True
 
                         If Len(XUPC(5)) < 11 Or Len(XUPC(5)) > 14 Then XUPC(5) = Nothing
 
@@ -1515,10 +1515,10 @@ Partial Public Class Form1
                     ' Slot 6, with the same steps as slot 1.
                     If w = 6 Then
 
-                        RecNo6.Text = [AS]
+                        RecNo6.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt06.Visible = False
                             SpareIt06.Visible = False
                             WantIt06.Visible = False
@@ -1603,7 +1603,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto6.Text = [AS]
+                            BookPhoto6.Text = ItemRecNo
                             BookPhoto6.Visible = True
                         End If
 
@@ -1620,7 +1620,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart06.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart06.Visible = True
 
                         If Len(XUPC(6)) < 11 Or Len(XUPC(6)) > 14 Then XUPC(6) = Nothing
 
@@ -1661,10 +1661,10 @@ Partial Public Class Form1
                     ' Slot 7, with the same steps as slot 1.
                     If w = 7 Then
 
-                        RecNo7.Text = [AS]
+                        RecNo7.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt07.Visible = False
                             SpareIt07.Visible = False
                             WantIt07.Visible = False
@@ -1749,7 +1749,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto7.Text = [AS]
+                            BookPhoto7.Text = ItemRecNo
                             BookPhoto7.Visible = True
                         End If
 
@@ -1767,7 +1767,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart07.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart07.Visible = True
 
                         If Len(XUPC(7)) < 11 Or Len(XUPC(7)) > 14 Then XUPC(7) = Nothing
 
@@ -1808,10 +1808,10 @@ Partial Public Class Form1
                     ' Slot 8, with the same steps as slot 1.
                     If w = 8 Then
 
-                        RecNo8.Text = [AS]
+                        RecNo8.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt08.Visible = False
                             SpareIt08.Visible = False
                             WantIt08.Visible = False
@@ -1896,7 +1896,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto8.Text = [AS]
+                            BookPhoto8.Text = ItemRecNo
                             BookPhoto8.Visible = True
                         End If
 
@@ -1913,7 +1913,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart08.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart08.Visible = True
                         If Len(XUPC(8)) < 11 Or Len(XUPC(8)) > 14 Then XUPC(8) = Nothing
 
                         If XUPC(8) <> Nothing Then
@@ -1953,10 +1953,10 @@ Partial Public Class Form1
                     ' Slot 9, with the same steps as slot 1.
                     If w = 9 Then
 
-                        RecNo9.Text = [AS]
+                        RecNo9.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt09.Visible = False
                             SpareIt09.Visible = False
                             WantIt09.Visible = False
@@ -2041,7 +2041,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto9.Text = [AS]
+                            BookPhoto9.Text = ItemRecNo
                             BookPhoto9.Visible = True
                         End If
 
@@ -2060,7 +2060,7 @@ Partial Public Class Form1
                         End If
 
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart09.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart09.Visible = True
                         If Len(XUPC(9)) < 11 Or Len(XUPC(9)) > 14 Then XUPC(9) = Nothing
 
                         If XUPC(9) <> Nothing Then
@@ -2100,10 +2100,10 @@ Partial Public Class Form1
                     ' Slot 10, with the same steps as slot 1.
                     If w = 10 Then
 
-                        RecNo10.Text = [AS]
+                        RecNo10.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt10.Visible = False
                             SpareIt10.Visible = False
                             WantIt10.Visible = False
@@ -2188,7 +2188,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto10.Text = [AS]
+                            BookPhoto10.Text = ItemRecNo
                             BookPhoto10.Visible = True
                         End If
 
@@ -2206,7 +2206,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart10.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart10.Visible = True
                         If Len(XUPC(10)) < 11 Or Len(XUPC(10)) > 14 Then XUPC(10) = Nothing
 
                         If XUPC(10) <> Nothing Then
@@ -2246,10 +2246,10 @@ Partial Public Class Form1
                     ' Slot 11, with the same steps as slot 1.
                     If w = 11 Then
 
-                        RecNo11.Text = [AS]
+                        RecNo11.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt11.Visible = False
                             SpareIt11.Visible = False
                             WantIt11.Visible = False
@@ -2334,7 +2334,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto11.Text = [AS]
+                            BookPhoto11.Text = ItemRecNo
                             BookPhoto11.Visible = True
                         End If
 
@@ -2352,7 +2352,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart11.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart11.Visible = True
                         If Len(XUPC(11)) < 11 Or Len(XUPC(11)) > 14 Then XUPC(11) = Nothing
 
                         If XUPC(11) <> Nothing Then
@@ -2391,10 +2391,10 @@ Partial Public Class Form1
                     End If
                     ' Slot 12, the page's last position, with the same steps as slot 1.
                     If w = 12 Then
-                        RecNo12.Text = [AS]
+                        RecNo12.Text = ItemRecNo
 
                         If WorkBox.Text = "Catalog" Then
-                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim([AS]), 6)
+                            SerialNo = Microsoft.VisualBasic.Right("000000" + Trim(ItemRecNo), 6)
                             OwnIt12.Visible = False
                             SpareIt12.Visible = False
                             WantIt12.Visible = False
@@ -2480,7 +2480,7 @@ Partial Public Class Form1
                         End If
 
                         If Cfg(13) = "1" Then
-                            BookPhoto12.Text = [AS]
+                            BookPhoto12.Text = ItemRecNo
                             BookPhoto12.Visible = True
                         End If
 
@@ -2498,7 +2498,7 @@ Partial Public Class Form1
 
                         End If
 
-                        If Trim(ASIN(Val([AS]))) <> Nothing Then Chart12.Visible = True
+                        If Trim(ASIN(Val(ItemRecNo))) <> Nothing Then Chart12.Visible = True
                         If Len(XUPC(12)) < 11 Or Len(XUPC(12)) > 14 Then XUPC(12) = Nothing
 
                         If XUPC(12) <> Nothing Then
