@@ -208,8 +208,8 @@ Partial Public Class Form1
             Me.Height = FormHeight
             Me.Width = FormWidth
 
-            ' The side strip starts 2 px right of the picture. It uses FullTextWidth (FullText width), not
-            ' PictureWidth (PictureBox width). The two are equal in every preset and must stay equal, or
+            ' The side strip starts 2 px right of the picture. It uses FullTextWidth, not
+            ' PictureWidth. The two are equal in every preset and must stay equal, or
             ' the strip drifts off the picture. In Normal, column 1 gives 38 + 175 + 2 = 215.
             Plus01.Left = ButtonsColumn1Left + FullTextWidth + 2
             Plus05.Left = ButtonsColumn1Left + FullTextWidth + 2
